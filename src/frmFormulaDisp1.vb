@@ -1,0 +1,45 @@
+Public Class frmFormulaDisp1
+    Inherits System.Windows.Forms.Form
+    Friend WithEvents lblTitle As New System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues1 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues1 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd1 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO1 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP1 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues2 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues2 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd2 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO2 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP2 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues3 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues3 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd3 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO3 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP3 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues4 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues4 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd4 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO4 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP4 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues5 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues5 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd5 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO5 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP5 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues6 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues6 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd6 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO6 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP6 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues7 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues7 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd7 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO7 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP7 As New System.Windows.Forms.TextBox
+    Friend WithEvents lblValues8 As New System.Windows.Forms.Label
+    Friend WithEvents txtValues8 As New System.Windows.Forms.TextBox
+    Friend WithEvents Butfrmd8 As New System.Windows.Forms.Button
+    Friend WithEvents lblValO8 As New System.Windows.Forms.Label
+    Friend WithEvents txtValOP8 As New System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMxCalc
+    Inherits System.Windows.Forms.Form
+End Class
