@@ -32,7 +32,7 @@ Module Module2
 
     ''' <summary>
     ''' Opens the database file, first making it from MediCalc.sql beside the program when the file
-    ''' does not exist, and sets con and con1 on it.
+    ''' does not exist, and sets con and con1 on it: one connection serves both.
     ''' </summary>
     Public Sub OpenDatabase(ByVal strPath As String)
         Dim blnNew As Boolean = Not IO.File.Exists(strPath)
@@ -40,7 +40,7 @@ Module Module2
         If blnNew Then
             con.Execute(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MediCalc.sql")))
         End If
-        con1 = New InTheHand.Data.Adoce.AdoceConnection(strPath)
+        con1 = con
     End Sub
 
 End Module

@@ -7,14 +7,13 @@ Namespace InTheHand.AdoceNet
     End Enum
 
     ''' <summary>
-    ''' The database file that recordsets read and write.
+    ''' The database file that recordsets read and write; the data adapters can read it too.
     ''' </summary>
     Public Class Connection
-        Friend ReadOnly Sqlite As SqliteConnection
+        Inherits InTheHand.Data.Adoce.AdoceConnection
 
         Public Sub New(ByVal path As String)
-            Sqlite = New SqliteConnection("Data Source=" & path)
-            Sqlite.Open()
+            MyBase.New(path)
         End Sub
 
         ''' <summary>
