@@ -31,6 +31,7 @@ INSERT INTO tbMain (ID, GID, Title) VALUES (991, 2, 'Blood Alcohol Level Content
 INSERT INTO tbMain (ID, GID, Title) VALUES (996, 2, 'GFR Estimation - MDRD Equation');
 INSERT INTO tbMain (ID, GID, Title) VALUES (1010, 3, 'Initial insulin requirements');
 INSERT INTO tbMain (ID, GID, Title) VALUES (1012, 3, 'Premeal Insulin Bolus');
+INSERT INTO tbMain (ID, GID, Title) VALUES (1001, 4, 'Highway Crosswind');
 
 INSERT INTO tbProperty VALUES (1015, 'Mass', '0');
 INSERT INTO tbProperty VALUES (1040, 'Weight', '0');

@@ -23,9 +23,9 @@ Public Class frmMain
         Dim da As New InTheHand.Data.Adoce.AdoceDataAdapter("Select * From tbGroup where GrpDF='0'", con1)
         Dim ds As New DataSet("tbl_Category")
         da.Fill(ds, "tbl_Category")
-        cbGroup.DataSource = ds.Tables("tbl_Category")
         cbGroup.DisplayMember = "GrpName"
         cbGroup.ValueMember = "GID".ToString
+        cbGroup.DataSource = ds.Tables("tbl_Category")
     End Sub
     ''' <summary>
     ''' Reloads the calculator list for the chosen group and resets the list mode.
@@ -43,9 +43,9 @@ Public Class frmMain
         Dim da As New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbMain where GID='" & Replace(obj, "'", "''") & "'", con1)
         Dim ds As New DataSet("tbl_Category")
         da.Fill(ds, "tbl_Category")
-        lstMain.DataSource = ds.Tables("tbl_Category")
         lstMain.DisplayMember = "Title"
         lstMain.ValueMember = "ID".ToString
+        lstMain.DataSource = ds.Tables("tbl_Category")
         cbGroup.Text = "Select a Group"
 
     End Sub
@@ -156,6 +156,10 @@ Public Class frmMain
                     GlVal = 999
                     Dim frm446 As New frmkappa
                     frm446.Show()
+                Case 1001
+                    GlVal = 1001
+                    Dim frm447 As New frmAuto1
+                    frm447.Show()
                 Case 1010
                     GlVal = 1010
                     ' frmInsulin serves both 1010 and 1012. Each case turns on only the inputs and

@@ -29,4 +29,48 @@ Module Screens
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Picks the calculator in its group, presses Launch and returns the screen that opened.
+    ''' </summary>
+    Function Launch(Of T As Form)(ByVal strGroup As String, ByVal strTitle As String) As T
+        Dim frm As frmMain = OpenMain()
+        PickGroup(frm, strGroup)
+        PickCalculator(frm, strTitle)
+        frm.cmdLaunch.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>
+    ''' Clicks the item of the form's main menu, or of one of its submenus, whose text starts so.
+    ''' </summary>
+    Sub ClickMenu(ByVal frm As Form, ByVal strText As String)
+        Dim items = frm.Menu.MenuItems.Cast(Of MenuItem)()
+        items = items.Concat(items.SelectMany(Function(item) item.MenuItems.Cast(Of MenuItem)()))
+        items.First(Function(item) item.Text.StartsWith(strText)).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action, closing each message box that it shows; returns their texts in order.
+    ''' </summary>
+    Function Messages(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim tmrClose As New Timer With {.Interval = 50}
+        AddHandler tmrClose.Tick,
+            Sub()
+                For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                    texts.Add(CStr(frmBox.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frmBox)))
+                    frmBox.Close()
+                Next
+            End Sub
+        tmrClose.Start()
+        Try
+            action()
+        Finally
+            tmrClose.Dispose()
+        End Try
+        Return texts
+    End Function
+
 End Module

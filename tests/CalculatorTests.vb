@@ -1,0 +1,167 @@
+''' <summary>
+''' Each calculator screen opened from the main window's list, computing from typed input through
+''' its Calc menu, with the examples that the screens' own comments give.
+''' </summary>
+Public Class CalculatorTests
+
+    Private Const strHint As String = "To see the full value please tap on the Labels next to the Output Value with Colored Background"
+
+    Private Shared Function Calc(ByVal frm As Form) As List(Of String)
+        Return Messages(Sub() ClickMenu(frm, "Calc"))
+    End Function
+
+    <Theory>
+    <InlineData("Clinical Scores", "Survey Sample Size", "95%", "5", "", 384.16, "Survey Sample Size", "ConfLevel")>
+    <InlineData("Blood and Kidney", "Schwartz Estimate - CRCL", "Infant (Term < 1 year)", "10", "70", 3.15, "Schwartz Estimate - CRCL", "proportionality constant")>
+    <InlineData("Blood and Kidney", "Reticulocyte Production Index", "Hct 30%-40%", "30", "90", 40, "Reticulocyte Production Index", "Maturation")>
+    Sub ClinicalCalcFormComputesEachMode(ByVal strGroup As String, ByVal strTitle As String, ByVal strChoice As String, ByVal strValue1 As String, ByVal strValue3 As String, ByVal dblResult As Double, ByVal strLabelTitle As String, ByVal strLabel1 As String)
+        Dim frm = Launch(Of ClinicalCalcForm)(strGroup, strTitle)
+        Assert.Equal(strLabelTitle, frm.lblTitle.Text)
+        Assert.Equal(strLabel1, frm.lblvalues1.Text)
+        frm.ComboBox1.SelectedItem = strChoice
+        frm.txtValues1.Text = strValue1
+        frm.txtValues3.Text = strValue3
+        Assert.Empty(Calc(frm))
+        Assert.Equal(dblResult, CDbl(frm.txtValues2.Text), 2)
+    End Sub
+
+    <Fact>
+    Sub ClinicalCalcFormGivesBloodVolumeAndAllowableLoss()
+        Dim frm = Launch(Of ClinicalCalcForm)("Blood and Kidney", "Blood loss - Maximum Allowable")
+        Assert.True(frm.txtValues4.Visible)
+        Assert.Equal(5, frm.ComboBox1.Items.Count)
+        frm.ComboBox1.SelectedItem = "Adult Men"
+        frm.txtValues1.Text = "70"
+        frm.txtValues3.Text = "45"
+        Calc(frm)
+        Assert.Equal("5250", frm.txtValues2.Text)
+        Assert.Equal("1750", frm.txtValues4.Text)
+    End Sub
+
+    <Fact>
+    Sub BloodAlcoholGivesLevelAndAnalysis()
+        Dim frm = Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content")
+        frm.txtValues0.Text = "12"
+        frm.txtValues1.Text = "160"
+        frm.txtValues2.Text = "5"
+        frm.txtValues3.Text = "1"
+        Assert.Equal({strHint}, Calc(frm))
+        Assert.Equal(0.013, CDbl(frm.txtValOP0.Text), 3)
+        Assert.Equal("You are not legally intoxicated", frm.txtValOP1.Text)
+        Assert.Equal(1, frm.TabControl1.SelectedIndex)
+    End Sub
+
+    <Fact>
+    Sub ApgarAddsTheFiveRatings()
+        Dim frm = Launch(Of frmMed2)("Clinical Scores", "APGAR Score")
+        frm.cboval0.SelectedItem = "Pink"
+        frm.cboval1.SelectedItem = "> 100"
+        frm.cboval2.SelectedItem = "Grimace"
+        frm.cboval3.SelectedItem = "Some tone"
+        frm.cboval4.SelectedItem = "Irregular"
+        Calc(frm)
+        Assert.Equal("7", frm.txtValOP0.Text)
+    End Sub
+
+    <Fact>
+    Sub GfrGivesTheMdrdEstimate()
+        Dim frm = Launch(Of GfrCalculatorForm)("Blood and Kidney", "GFR Estimation - MDRD Equation")
+        frm.cboval0.SelectedItem = "Female"
+        frm.cboval1.SelectedItem = "Black"
+        For Each txt In {frm.txtValues0, frm.txtValues1, frm.txtValues2, frm.txtValues3}
+            txt.Text = "1"
+        Next
+        Calc(frm)
+        Assert.Equal(152.86, CDbl(frm.txtValOP0.Text), 2)
+    End Sub
+
+    <Fact>
+    Sub PeldGivesTheScore()
+        Dim frm = Launch(Of PeldScoreForm)("Clinical Scores", "PELD Score in Liver Disease")
+        frm.cboval0.SelectedItem = "> 2 years old"
+        frm.cboval1.SelectedItem = "Normal"
+        frm.txtValues0.Text = "3.5"
+        frm.txtValues1.Text = "1"
+        frm.txtValues2.Text = "1"
+        Calc(frm)
+        Assert.Equal(-8.61, CDbl(frm.txtValOP0.Text), 2)
+    End Sub
+
+    <Fact>
+    Sub KappaGivesAgreementAndKappa()
+        Dim frm = Launch(Of frmkappa)("Clinical Scores", "Kappa measurement")
+        frm.txtValues0.Text = "20"
+        frm.txtValues1.Text = "5"
+        frm.txtValues2.Text = "10"
+        frm.txtValues3.Text = "15"
+        Calc(frm)
+        Assert.Equal("50", frm.txtValOP0.Text)
+        Assert.Equal("0.7", frm.txtValOP1.Text)
+        Assert.Equal("0.505", frm.txtValOP2.Text)
+        Assert.Equal(0.394, CDbl(frm.txtValOP3.Text), 3)
+    End Sub
+
+    <Fact>
+    Sub InsulinGivesInitialRequirements()
+        Dim frm = Launch(Of frmInsulin)("Dosing and Body", "Initial insulin requirements")
+        Assert.False(frm.txtValues1.Visible)
+        frm.cboval0.SelectedItem = "Humalog"
+        frm.txtValues0.Text = "50"
+        Calc(frm)
+        Assert.Equal({"0.8335", "6.6665", "36", "10"}, {frm.txtValOP0.Text, frm.txtValOP1.Text, frm.txtValOP2.Text, frm.txtValOP3.Text})
+    End Sub
+
+    <Fact>
+    Sub InsulinGivesPremealBolus()
+        Dim frm = Launch(Of frmInsulin)("Dosing and Body", "Premeal Insulin Bolus")
+        Assert.True(frm.txtValues3.Visible)
+        Assert.False(frm.txtValOP1.Visible)
+        frm.cboval0.SelectedItem = "Humalog"
+        frm.txtValues0.Text = "50"
+        frm.txtValues1.Text = "200"
+        frm.txtValues2.Text = "100"
+        frm.txtValues3.Text = "60"
+        Calc(frm)
+        Assert.Equal(8.78, CDbl(frm.txtValOP0.Text), 2)
+    End Sub
+
+    <Fact>
+    Sub CrosswindGivesSideSpeedAndGain()
+        Dim frm = Launch(Of frmAuto1)("Travel", "Highway Crosswind")
+        frm.txtValues0.Text = "0"
+        frm.txtValues1.Text = "80"
+        frm.txtValues2.Text = "20"
+        Calc(frm)
+        Assert.Equal({"right", "20", "loss", "4"}, {frm.txtValOP0.Text, frm.txtValOP1.Text, frm.txtValOP2.Text, frm.txtValOP3.Text})
+    End Sub
+
+    <Fact>
+    Sub EmptyFieldsAskForTheValues()
+        Dim frmAlcohol = Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content")
+        Assert.Equal({"Enter the values"}, Calc(frmAlcohol))
+        Assert.Equal("", frmAlcohol.txtValOP0.Text)
+        Dim frmGfr = Launch(Of GfrCalculatorForm)("Blood and Kidney", "GFR Estimation - MDRD Equation")
+        Assert.Equal({"Enter the values"}, Calc(frmGfr))
+        Dim frmPeld = Launch(Of PeldScoreForm)("Clinical Scores", "PELD Score in Liver Disease")
+        Assert.Equal({"Enter the values"}, Calc(frmPeld))
+        Dim frmInsulin = Launch(Of frmInsulin)("Dosing and Body", "Initial insulin requirements")
+        Assert.Equal({"Enter the values"}, Calc(frmInsulin))
+        Dim frmCrosswind = Launch(Of frmAuto1)("Travel", "Highway Crosswind")
+        Assert.Equal({"Highway heading, Wind direction and Speed are required"}, Calc(frmCrosswind))
+    End Sub
+
+    <Fact>
+    Sub KeypadWritesToTheFocusedFieldAndBacksSpace()
+        Dim frm = Launch(Of frmkappa)("Clinical Scores", "Kappa measurement")
+        frm.txtValues2.Focus()
+        Application.DoEvents()
+        frm.cmdNumPad4.PerformClick()
+        frm.cmdNumPadDot.PerformClick()
+        frm.cmdNumPad5.PerformClick()
+        frm.cmdNumPadC.PerformClick()
+        frm.cmdNumPad7.PerformClick()
+        Assert.Equal("4.7", frm.txtValues2.Text)
+        Assert.Equal("", frm.txtValues0.Text)
+    End Sub
+
+End Class
