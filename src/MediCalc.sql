@@ -47,3 +47,25 @@ INSERT INTO tbUnits VALUES (6, 'in', 1012, 0.0254, '0');
 INSERT INTO tbUnits VALUES (7, 'l', 1021, 1, '0');
 INSERT INTO tbUnits VALUES (8, 'ml', 1021, 0.001, '0');
 INSERT INTO tbUnits VALUES (9, 'fl oz', 1021, 0.0295735295625, '0');
+INSERT INTO tbProperty VALUES (1022, 'Pressure', '0');
+INSERT INTO tbProperty VALUES (1114, 'Concentration', '0');
+INSERT INTO tbProperty VALUES (1200, 'Flow rate', '0');
+INSERT INTO tbProperty VALUES (1201, 'Body mass index', '0');
+
+INSERT INTO tbUnits VALUES (10, 'mmHg', 1022, 1, '0');
+INSERT INTO tbUnits VALUES (11, 'kPa', 1022, 7.50061683, '0');
+INSERT INTO tbUnits VALUES (12, 'mg/dl', 1114, 1, '0');
+INSERT INTO tbUnits VALUES (13, 'mg/l', 1114, 0.1, '0');
+INSERT INTO tbUnits VALUES (14, 'ml/min', 1200, 1, '0');
+INSERT INTO tbUnits VALUES (15, 'l/h', 1200, 16.6666666667, '0');
+INSERT INTO tbUnits VALUES (16, 'kg/m2', 1201, 1, '0');
+
+-- Formula calculators: Formula k is output k's expression over the inputs, input k written as Ink.
+-- UnitIDs lists the inputs' unit slots, then from slot DropIndex on the outputs'; 9999 is no unit.
+INSERT INTO tbMain (ID, GID, Title, DropIndex, In1, In2, Out1, Formula1, UnitIDs)
+    VALUES (2001, 3, 'Body Mass Index', 2, 'Weight', 'Height', 'BMI', 'In1 / (In2 * In2)', '1,4,16');
+INSERT INTO tbMain (ID, GID, Title, DropIndex, In1, In2, Out1, Formula1, UnitIDs)
+    VALUES (2002, 1, 'Mean Arterial Pressure', 2, 'Systolic', 'Diastolic', 'MAP', '(In1 + 2 * In2) / 3', '10,10,10');
+INSERT INTO tbMain (ID, GID, Title, DropIndex, In1, In2, In3, Out1, Out2, Formula1, Formula2, UnitIDs)
+    VALUES (2003, 2, 'Creatinine Clearance - Cockcroft-Gault', 3, 'Age', 'Weight', 'Serum creatinine', 'CrCl men', 'CrCl women',
+        '(140 - In1) * In2 / (72 * In3)', '0.85 * (140 - In1) * In2 / (72 * In3)', '9999,1,12,14,14');

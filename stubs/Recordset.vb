@@ -38,8 +38,18 @@ Namespace InTheHand.AdoceNet
         Private rows As DataTable
         Private position As Integer
 
-        Public Sub Open(ByVal source As String, ByVal activeConnection As Connection, Optional ByVal lockType As LockType = LockType.Optimistic, Optional ByVal options As CommandType = CommandType.Text)
+        Public Sub Open(ByVal source As String, ByVal activeConnection As Connection)
+            Open(source, activeConnection, LockType.Optimistic, CommandType.Text)
+        End Sub
+
+        ''' <summary>
+        ''' Each ? in the select takes the next of the values.
+        ''' </summary>
+        Public Sub Open(ByVal source As String, ByVal activeConnection As Connection, ByVal lockType As LockType, ByVal options As CommandType, ByVal ParamArray values() As Object)
             adapter = New SqliteDataAdapter(source, activeConnection.Sqlite)
+            For Each value As Object In values
+                adapter.SelectCommand.Parameters.Add(New SqliteParameter With {.Value = value})
+            Next
             Dim builder As New SqliteCommandBuilder(adapter)
             rows = New DataTable()
             adapter.Fill(rows)
