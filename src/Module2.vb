@@ -43,4 +43,37 @@ Module Module2
         con1 = con
     End Sub
 
+    ''' <summary>
+    ''' Binds the combo box to the shown properties that own shown units, with none picked yet, so
+    ''' that picking any property raises SelectedIndexChanged.
+    ''' </summary>
+    Public Sub BindShownProperties(ByVal cb As ComboBox)
+        Dim da As New InTheHand.Data.Adoce.AdoceDataAdapter("select * from tbProperty where DF='0' and PropId in (select PropId from tbUnits where DF='0')", con1)
+        Dim ds As New DataSet("tbl_Category")
+        da.Fill(ds, "tbl_Category")
+        cb.DisplayMember = "TypeName"
+        cb.ValueMember = "PropId"
+        cb.DataSource = ds.Tables("tbl_Category")
+        cb.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>
+    ''' Lists the names of a property's shown units in each list, and returns their UValues in the
+    ''' same order.
+    ''' </summary>
+    Public Function ListShownUnits(ByVal propId As Object, ByVal ParamArray lists() As IList) As List(Of Double)
+        Dim dblUValues As New List(Of Double)
+        Dim rec As New InTheHand.AdoceNet.Recordset
+        rec.Open("select * from tbUnits where PropId = ? and DF = '0'", con, InTheHand.AdoceNet.LockType.Optimistic, CommandType.Text, propId)
+        While Not rec.EOF
+            For Each lst As IList In lists
+                lst.Add(rec.Fields(1).Value)
+            Next
+            dblUValues.Add(CDbl(rec.Fields(3).Value))
+            rec.MoveNext()
+        End While
+        rec.Close()
+        Return dblUValues
+    End Function
+
 End Module

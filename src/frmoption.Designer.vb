@@ -51,24 +51,28 @@ Partial Class frmoption
         '
         'cmdShowAll
         '
+        Me.cmdShowAll.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.cmdShowAll.Location = New System.Drawing.Point(100, 219)
         Me.cmdShowAll.Size = New System.Drawing.Size(38, 20)
         Me.cmdShowAll.Text = "<<"
         '
         'cmdHideAll
         '
+        Me.cmdHideAll.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.cmdHideAll.Location = New System.Drawing.Point(100, 199)
         Me.cmdHideAll.Size = New System.Drawing.Size(38, 20)
         Me.cmdHideAll.Text = ">>"
         '
         'cmdShowSel
         '
+        Me.cmdShowSel.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.cmdShowSel.Location = New System.Drawing.Point(100, 129)
         Me.cmdShowSel.Size = New System.Drawing.Size(38, 20)
         Me.cmdShowSel.Text = "<"
         '
         'cmdHideSel
         '
+        Me.cmdHideSel.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.cmdHideSel.Location = New System.Drawing.Point(100, 109)
         Me.cmdHideSel.Size = New System.Drawing.Size(38, 20)
         Me.cmdHideSel.Text = ">"

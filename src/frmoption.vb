@@ -238,9 +238,9 @@ Public Class frmoption
         da = New AdoceDataAdapter("Select * From tbProperty", con1)
         dsMain = New DataSet("tbl_Category")
         da.Fill(dsMain, "tbl_Category")
-        cbProperty1.DataSource = dsMain.Tables("tbl_Category")
         cbProperty1.DisplayMember = "TypeName"
         cbProperty1.ValueMember = "PropId".ToString
+        cbProperty1.DataSource = dsMain.Tables("tbl_Category")
     End Sub
     ''' <summary>
     ''' Maps some ids to another id and passes every other id through unchanged. For example, "1040"

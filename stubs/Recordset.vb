@@ -17,14 +17,22 @@ Namespace InTheHand.AdoceNet
         End Sub
 
         ''' <summary>
+        ''' A command on this file in which each ? takes the next of the values.
+        ''' </summary>
+        Friend Function Command(ByVal commandText As String, ByVal values() As Object) As SqliteCommand
+            Dim sqliteCommand As New SqliteCommand(commandText, Sqlite)
+            For Each value As Object In values
+                sqliteCommand.Parameters.Add(New SqliteParameter With {.Value = value})
+            Next
+            Return sqliteCommand
+        End Function
+
+        ''' <summary>
         ''' Runs statements that return no rows. Each ? in the text takes the next of the values.
         ''' </summary>
         Public Function Execute(ByVal commandText As String, ByVal ParamArray values() As Object) As Integer
-            Using command As New SqliteCommand(commandText, Sqlite)
-                For Each value As Object In values
-                    command.Parameters.Add(New SqliteParameter With {.Value = value})
-                Next
-                Return command.ExecuteNonQuery()
+            Using sqliteCommand As SqliteCommand = Command(commandText, values)
+                Return sqliteCommand.ExecuteNonQuery()
             End Using
         End Function
     End Class
@@ -34,7 +42,8 @@ Namespace InTheHand.AdoceNet
     ''' current row back to the table that the select names.
     ''' </summary>
     Public Class Recordset
-        Private adapter As SqliteDataAdapter
+        Private connection As Connection
+        Private table As String
         Private rows As DataTable
         Private position As Integer
 
@@ -46,13 +55,12 @@ Namespace InTheHand.AdoceNet
         ''' Each ? in the select takes the next of the values.
         ''' </summary>
         Public Sub Open(ByVal source As String, ByVal activeConnection As Connection, ByVal lockType As LockType, ByVal options As CommandType, ByVal ParamArray values() As Object)
-            adapter = New SqliteDataAdapter(source, activeConnection.Sqlite)
-            For Each value As Object In values
-                adapter.SelectCommand.Parameters.Add(New SqliteParameter With {.Value = value})
-            Next
-            Dim builder As New SqliteCommandBuilder(adapter)
+            connection = activeConnection
+            table = Text.RegularExpressions.Regex.Match(source, "\bfrom\s+(\w+)", Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
             rows = New DataTable()
-            adapter.Fill(rows)
+            Using adapter As New SqliteDataAdapter(activeConnection.Command(source, values))
+                adapter.Fill(rows)
+            End Using
             position = 0
         End Sub
 
@@ -72,12 +80,17 @@ Namespace InTheHand.AdoceNet
             position += 1
         End Sub
 
+        ''' <summary>
+        ''' Writes every column of the current row to the table's row with the same first column,
+        ''' which is the table's key.
+        ''' </summary>
         Public Sub Update()
-            adapter.Update(rows)
+            Dim row As DataRow = rows.Rows(position)
+            Dim assignments = rows.Columns.Cast(Of DataColumn).Skip(1).Select(Function(column) column.ColumnName & " = ?")
+            connection.Execute("update " & table & " set " & String.Join(", ", assignments) & " where " & rows.Columns(0).ColumnName & " = ?", row.ItemArray.Skip(1).Concat({row(0)}).ToArray())
         End Sub
 
         Public Sub Close()
-            adapter.Dispose()
             rows = Nothing
         End Sub
     End Class

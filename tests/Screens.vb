@@ -42,6 +42,14 @@ Module Screens
     End Function
 
     ''' <summary>
+    ''' Clicks the main window's menu item and returns the newest screen of the type it opens.
+    ''' </summary>
+    Function FromMenu(Of T As Form)(ByVal frm As frmMain, ByVal strItem As String) As T
+        ClickMenu(frm, strItem)
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
+    ''' <summary>
     ''' Clicks the item of the form's main menu, or of one of its submenus, whose text starts so.
     ''' </summary>
     Sub ClickMenu(ByVal frm As Form, ByVal strText As String)
