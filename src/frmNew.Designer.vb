@@ -105,16 +105,16 @@ Partial Class frmNew
         '
         'frmNew
         '
-        Me.Controls.Add(Me.cbUnit)
-        Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.txtValue)
-        Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.txtUnitValue)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.cbProperty)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.lblTitle)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.cbProperty)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.txtUnitValue)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.txtValue)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.cbUnit)
         Me.Menu = Me.MainMenu1
         Me.Text = "New Unit - MediCalc"
 

@@ -129,18 +129,18 @@ Partial Class frmUnitConvert
         '
         'frmUnitConvert
         '
-        Me.Controls.Add(Me.txtOutput)
-        Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.txtInput)
-        Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Panel2)
-        Me.Controls.Add(Me.lstUnitTo)
-        Me.Controls.Add(Me.lstUnitFrm)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.cbProperty)
-        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.lblTitle)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.cbProperty)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.lstUnitFrm)
+        Me.Controls.Add(Me.lstUnitTo)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.txtInput)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.txtOutput)
         Me.Menu = Me.MainMenu1
         Me.Text = "Converter - MediCalc"
 
