@@ -279,6 +279,7 @@ Partial Class ClinicalCalcForm
         Me.Controls.Add(Me.txtValues1)
         Me.Controls.Add(Me.lblvalues2)
         Me.Controls.Add(Me.lblvalues1)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Menu = Me.MainMenu1
 
     End Sub

@@ -379,6 +379,7 @@ Partial Public Class GfrCalculatorForm
         Me.Controls.Add(Me.cmdNumPad2)
         Me.Controls.Add(Me.cmdNumPad1)
         Me.Controls.Add(Me.TabControl1)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Menu = Me.MainMenu1
         Me.Text = "GFR Estimation - MDRD Equation  - MediCalc"
 

@@ -245,6 +245,7 @@ Partial Class PeldScoreForm
         Me.Controls.Add(Me.cmdNumPad2)
         Me.Controls.Add(Me.cmdNumPad1)
         Me.Controls.Add(Me.TabControl1)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Menu = Me.MainMenu1
         Me.Text = "PELD Score in Liver Disease  - MediCalc"
 

@@ -339,6 +339,7 @@ Partial Class frmAuto1
         Me.Controls.Add(Me.cmdNumPad2)
         Me.Controls.Add(Me.cmdNumPad1)
         Me.Controls.Add(Me.TabControl1)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Menu = Me.MainMenu1
         Me.Text = "Highway Crosswind - MediCalc"
 

@@ -410,6 +410,7 @@ Partial Class frmInsulin
         Me.Controls.Add(Me.cmdNumPad2)
         Me.Controls.Add(Me.cmdNumPad1)
         Me.Controls.Add(Me.TabControl1)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Menu = Me.MainMenu1
 
     End Sub

@@ -185,6 +185,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.Panel4)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel2)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Menu = Me.MainMenu2
         Me.Text = "Main Menu -  MediCalc"
 
