@@ -7,7 +7,7 @@ Public Class CalculatorTests
     Private Const strHint As String = "To see the full value please tap on the Labels next to the Output Value with Colored Background"
 
     Private Shared Function Calc(ByVal frm As Form) As List(Of String)
-        Return Messages(Sub() ClickMenu(frm, "Calc"))
+        Return ClickMenu(frm, "Calc")
     End Function
 
     <Theory>

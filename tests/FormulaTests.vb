@@ -12,7 +12,7 @@ Public Class FormulaTests
         frm.txtValues2.Text = "1.75"
         frm.Butfrmd2.PerformClick()
         Assert.Equal("Height (m) = 1.75", frm.lblTitle.Text)
-        Assert.Empty(Messages(Sub() ClickMenu(frm, "Calc")))
+        Assert.Empty(ClickMenu(frm, "Calc"))
         Assert.Equal(22.86, CDbl(frm.txtValOP1.Text), 2)
     End Sub
 
@@ -35,7 +35,7 @@ Public Class FormulaTests
     Sub EmptyInputAsksForTheValues()
         Dim frm = Launch(Of frmFormulaDisp1)("Clinical Scores", "Mean Arterial Pressure")
         frm.txtValues1.Text = "120"
-        Assert.Equal({"Enter the values"}, Messages(Sub() ClickMenu(frm, "Calc")))
+        Assert.Equal({"Enter the values"}, ClickMenu(frm, "Calc"))
         Assert.Equal("", frm.txtValOP1.Text)
     End Sub
 

@@ -13,7 +13,7 @@ Public Class MenuScreenTests
         ClickMenu(frm, "Calc")
         Assert.Equal("3.5", frm.txtResult.Text)
         frm.txtExpression.Text = "7/(2"
-        Assert.Equal({"Enter the values"}, Messages(Sub() ClickMenu(frm, "Calc")))
+        Assert.Equal({"Enter the values"}, ClickMenu(frm, "Calc"))
         ClickMenu(frm, "Clear")
         Assert.Equal("", frm.txtExpression.Text & frm.txtResult.Text)
     End Sub

@@ -50,14 +50,17 @@ Module Screens
     End Function
 
     ''' <summary>
-    ''' Clicks the item of the form's main menu, or of one of its submenus, whose text starts so.
+    ''' Clicks the item of the form's main menu, or of one of its submenus, whose text starts so;
+    ''' returns the texts of the message boxes that the click shows.
     ''' </summary>
-    Sub ClickMenu(ByVal frm As Form, ByVal strText As String)
+    Function ClickMenu(ByVal frm As Form, ByVal strText As String) As List(Of String)
         Dim items = frm.Menu.MenuItems.Cast(Of MenuItem)()
         items = items.Concat(items.SelectMany(Function(item) item.MenuItems.Cast(Of MenuItem)()))
-        items.First(Function(item) item.Text.StartsWith(strText)).PerformClick()
-        Application.DoEvents()
-    End Sub
+        Return Messages(Sub()
+                            items.First(Function(item) item.Text.StartsWith(strText)).PerformClick()
+                            Application.DoEvents()
+                        End Sub)
+    End Function
 
     ''' <summary>
     ''' Runs the action, closing each message box that it shows; returns their texts in order.

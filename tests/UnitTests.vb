@@ -42,13 +42,13 @@ Public Class UnitTests
         frmConvert.cbProperty.SelectedIndex = frmConvert.cbProperty.FindStringExact("Mass")
         frmConvert.lstUnitFrm.SelectedItem = "kg"
         frmConvert.txtInput.Text = "2"
-        Assert.Equal({"Enter the values"}, Messages(Sub() ClickMenu(frmConvert, "Calc")))
+        Assert.Equal({"Enter the values"}, ClickMenu(frmConvert, "Calc"))
         Assert.Equal("", frmConvert.txtOutput.Text)
         Dim frmAdd = FromMenu(Of frmNew)(frmMain, "New")
         frmAdd.cbProperty.SelectedIndex = frmAdd.cbProperty.FindStringExact("Mass")
         frmAdd.cbUnit.SelectedItem = "lb"
         frmAdd.txtValue.Text = "14"
-        Assert.Equal({"Enter the values"}, Messages(Sub() ClickMenu(frmAdd, "Save")))
+        Assert.Equal({"Enter the values"}, ClickMenu(frmAdd, "Save"))
         Assert.Equal(3, Convert(frmMain, "Mass", "1", "kg", "g").lstUnitFrm.Items.Count)
     End Sub
 
@@ -61,7 +61,7 @@ Public Class UnitTests
         frmAdd.txtUnitValue.Text = "stone"
         frmAdd.cbUnit.SelectedItem = "lb"
         frmAdd.txtValue.Text = "14"
-        Assert.Equal({"Unit Saved"}, Messages(Sub() ClickMenu(frmAdd, "Save")))
+        Assert.Equal({"Unit Saved"}, ClickMenu(frmAdd, "Save"))
         Assert.Equal(14, CDbl(Convert(frmMain, "Mass", "1", "stone", "lb").txtOutput.Text), 9)
         Assert.Contains("stone", Names(Options(frmMain, "Weight").VisibleList.Items))
     End Sub
@@ -71,25 +71,30 @@ Public Class UnitTests
         Dim frmMain = OpenMain()
         Dim frm = Options(frmMain, Nothing)
         frm.VisibleList.SelectedIndex = frm.VisibleList.FindStringExact("Volume")
-        frm.cmdHideSel.PerformClick()
+        Assert.Empty(Messages(Sub() frm.cmdHideSel.PerformClick()))
         Assert.Contains("Volume", Names(frm.HiddenList.Items))
         frm = Options(frmMain, "Mass")
         frm.VisibleList.SelectedIndex = frm.VisibleList.FindStringExact("g")
-        frm.cmdHideSel.PerformClick()
+        Assert.Empty(Messages(Sub() frm.cmdHideSel.PerformClick()))
         Dim frmConvert = Convert(frmMain, "Mass", "1", "kg", "lb")
         Assert.DoesNotContain("Volume", Names(frmConvert.cbProperty.Items))
         Assert.Equal({"kg", "lb"}, Names(frmConvert.lstUnitFrm.Items))
 
-        Options(frmMain, Nothing).cmdShowAll.PerformClick()
-        Options(frmMain, "Mass").cmdShowAll.PerformClick()
+        frm = Options(frmMain, Nothing)
+        Assert.Empty(Messages(Sub() frm.cmdShowAll.PerformClick()))
+        frm = Options(frmMain, "Mass")
+        Assert.Empty(Messages(Sub() frm.cmdShowAll.PerformClick()))
         frmConvert = Convert(frmMain, "Mass", "1", "kg", "lb")
         Assert.Contains("Volume", Names(frmConvert.cbProperty.Items))
         Assert.Equal({"kg", "g", "lb"}, Names(frmConvert.lstUnitFrm.Items))
     End Sub
 
     <Fact>
-    Sub WeightListsTheMassUnits()
-        Assert.Equal({"kg", "g", "lb"}, Names(Options(OpenMain(), "Weight").VisibleList.Items))
+    Sub UnitsModeListsThePickedPropertysUnits()
+        Dim frm = Options(OpenMain(), "Length")
+        Assert.Equal({"m", "cm", "in"}, Names(frm.VisibleList.Items))
+        frm.cbProperty1.SelectedIndex = frm.cbProperty1.FindStringExact("Weight")
+        Assert.Equal({"kg", "g", "lb"}, Names(frm.VisibleList.Items))
     End Sub
 
     <Fact>
