@@ -75,8 +75,9 @@ Public Class frmFormulaDisp1
     Private Sub Butfrmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butfrmd1.Click, Butfrmd2.Click, Butfrmd3.Click, Butfrmd4.Click, Butfrmd5.Click, Butfrmd6.Click, Butfrmd7.Click, Butfrmd8.Click
         Dim k As Integer = Array.IndexOf(New Button() {Butfrmd1, Butfrmd2, Butfrmd3, Butfrmd4, Butfrmd5, Butfrmd6, Butfrmd7, Butfrmd8}, sender)
         Dim lblIn() As Label = {lblValues1, lblValues2, lblValues3, lblValues4, lblValues5, lblValues6, lblValues7, lblValues8}
-        If Len(Inputs()(k).Text) > 0 Then
-            lblTitle.Text = lblIn(k).Text & " = " & Inputs()(k).Text
+        Dim txtIn As TextBox = Inputs()(k)
+        If Len(txtIn.Text) > 0 Then
+            lblTitle.Text = lblIn(k).Text & " = " & txtIn.Text
         End If
     End Sub
 
