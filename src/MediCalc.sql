@@ -67,5 +67,5 @@ INSERT INTO tbMain (ID, GID, Title, DropIndex, In1, In2, Out1, Formula1, UnitIDs
 INSERT INTO tbMain (ID, GID, Title, DropIndex, In1, In2, Out1, Formula1, UnitIDs)
     VALUES (2002, 1, 'Mean Arterial Pressure', 2, 'Systolic', 'Diastolic', 'MAP', '(In1 + 2 * In2) / 3', '10,10,10');
 INSERT INTO tbMain (ID, GID, Title, DropIndex, In1, In2, In3, Out1, Out2, Formula1, Formula2, UnitIDs)
-    VALUES (2003, 2, 'Creatinine Clearance - Cockcroft-Gault', 3, 'Age', 'Weight', 'Serum creatinine', 'CrCl men', 'CrCl women',
+    VALUES (2003, 2, 'Creatinine Clearance - Cockcroft-Gault', 3, 'Age', 'Weight', 'Creatinine', 'CrCl men', 'CrCl women',
         '(140 - In1) * In2 / (72 * In3)', '0.85 * (140 - In1) * In2 / (72 * In3)', '9999,1,12,14,14');

@@ -56,7 +56,13 @@ Public Class frmFormulaDisp1
                         strExpr = Replace(strExpr, "In" & (n + 1), "(" & CDbl(txtIn(n).Text).ToString(Globalization.CultureInfo.InvariantCulture) & ")")
                     End If
                 Next
-                txtOut(k).Text = CStr(CDbl(New DataTable().Compute(strExpr, "")))
+                Try
+                    txtOut(k).Text = CStr(CDbl(New DataTable().Compute(strExpr, "")))
+                Catch
+                    ' An expression that Compute refuses or cannot finish, such as a zero divisor.
+                    MsgBox("Enter the values")
+                    Exit Sub
+                End Try
             End If
         Next
         TabControl1.SelectedIndex = 1

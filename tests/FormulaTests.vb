@@ -19,7 +19,7 @@ Public Class FormulaTests
     <Fact>
     Sub TwoOutputsTakeTheirUnitsFromDropIndex()
         Dim frm = Launch(Of frmFormulaDisp1)("Blood and Kidney", "Creatinine Clearance - Cockcroft-Gault")
-        Assert.Equal("Serum creatinine (mg/dl)", frm.lblValues3.Text)
+        Assert.Equal("Creatinine (mg/dl)", frm.lblValues3.Text)
         Assert.Equal("CrCl women (ml/min)", frm.lblValO2.Text)
         frm.txtValues1.Text = "40"
         frm.txtValues2.Text = "72"
@@ -32,11 +32,16 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
-    Sub EmptyInputAsksForTheValues()
+    Sub EmptyInputOrZeroDivisorAsksForTheValues()
         Dim frm = Launch(Of frmFormulaDisp1)("Clinical Scores", "Mean Arterial Pressure")
         frm.txtValues1.Text = "120"
         Assert.Equal({"Enter the values"}, ClickMenu(frm, "Calc"))
         Assert.Equal("", frm.txtValOP1.Text)
+        frm = Launch(Of frmFormulaDisp1)("Blood and Kidney", "Creatinine Clearance - Cockcroft-Gault")
+        frm.txtValues1.Text = "60"
+        frm.txtValues2.Text = "80"
+        frm.txtValues3.Text = "0"
+        Assert.Equal({"Enter the values"}, ClickMenu(frm, "Calc"))
     End Sub
 
 End Class
