@@ -111,21 +111,21 @@ Public Class frmInsulin
         End If
     End Sub
 
-    Private Sub txtValOP1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtValOP1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValOP1.GotFocus
         If Len(txtValOP1.Text) > 0 Then
             lblTitle.Text = lblValO2.Text & " = " & txtValOP1.Text
             txtValOP1.Focus()
         End If
     End Sub
 
-    Private Sub txtValOP2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtValOP2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValOP2.GotFocus
         If Len(txtValOP2.Text) > 0 Then
             lblTitle.Text = lblValO3.Text & " = " & txtValOP2.Text
             txtValOP2.Focus()
         End If
     End Sub
 
-    Private Sub txtValOP3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtValOP3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValOP3.GotFocus
         If Len(txtValOP3.Text) > 0 Then
             lblTitle.Text = lblValO4.Text & " = " & txtValOP3.Text
             txtValOP3.Focus()

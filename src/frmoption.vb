@@ -147,11 +147,11 @@ Public Class frmoption
 
             End If
             If bytflgIndex = 0 Then
-                ' Option Strict Off lets the Object value become a String here. Unlike the list
-                ' lookup, this id is not normalized.
+                ' Option Strict Off lets the Object value become a String here. As in the list
+                ' lookup, this id is passed through NormalizeUnitId.
                 strID3 = cbProperty1.SelectedValue()
                 rec1 = New Recordset
-                rec1.Open("select * from tbUnits where PropID= '" & Replace(strID3, "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
+                rec1.Open("select * from tbUnits where PropID= '" & Replace(NormalizeUnitId(strID3), "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
                 While Not rec1.EOF
                     rec1.Fields(4).Value = "1"
                     rec1.Update()
@@ -185,7 +185,7 @@ Public Class frmoption
             If bytflgIndex = 0 Then
                 strID2 = cbProperty1.SelectedValue()
                 rec1 = New Recordset
-                rec1.Open("select * from tbUnits where PropID= '" & Replace(strID2, "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
+                rec1.Open("select * from tbUnits where PropID= '" & Replace(NormalizeUnitId(strID2), "'", "''") & "'", con, LockType.Optimistic, CommandType.Text)
                 While Not rec1.EOF
                     rec1.Fields(4).Value = "0"
                     rec1.Update()

@@ -112,6 +112,17 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Sub InsulinOutputTapShowsItsFullValue()
+        Dim frm = Launch(Of frmInsulin)("Dosing and Body", "Initial insulin requirements")
+        frm.cboval0.SelectedItem = "Humalog"
+        frm.txtValues0.Text = "50"
+        Calc(frm)
+        frm.txtValOP1.Focus()
+        Application.DoEvents()
+        Assert.Equal("Pre-meal Bolus(units) = 6.6665", frm.lblTitle.Text)
+    End Sub
+
+    <Fact>
     Sub InsulinGivesPremealBolus()
         Dim frm = Launch(Of frmInsulin)("Dosing and Body", "Premeal Insulin Bolus")
         Assert.True(frm.txtValues3.Visible)

@@ -98,6 +98,17 @@ Public Class UnitTests
     End Sub
 
     <Fact>
+    Sub HideAllAndShowAllOnWeightActOnTheMassUnits()
+        Dim frmMain = OpenMain()
+        Dim frm = Options(frmMain, "Weight")
+        Assert.Empty(Messages(Sub() frm.cmdHideAll.PerformClick()))
+        Assert.Equal({"kg", "g", "lb"}, Names(frm.HiddenList.Items))
+        Assert.DoesNotContain("Mass", Names(FromMenu(Of frmUnitConvert)(frmMain, "Converter").cbProperty.Items))
+        Assert.Empty(Messages(Sub() frm.cmdShowAll.PerformClick()))
+        Assert.Equal({"kg", "g", "lb"}, Names(frm.VisibleList.Items))
+    End Sub
+
+    <Fact>
     Sub ButtonWithNothingSelectedHasNoData()
         Dim frm = Options(OpenMain(), Nothing)
         Assert.Equal({"No Data For This Operation"}, Messages(Sub() frm.cmdShowSel.PerformClick()))
