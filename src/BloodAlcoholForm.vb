@@ -49,10 +49,10 @@ Public Class BloodAlcoholForm
         percent = txtValues2.Text
         hours = txtValues3.Text
         analysis = ""
-        ' Only empty fields are caught here. Every field must also parse as a number for the
-        ' conversions below.
-        If ounces = "" Or weight = "" Or percent = "" Or hours = "" Then
-            MsgBox("Enter the values")
+        ' An empty field, or one that does not read as a number, such as "1..2", is caught here,
+        ' so the conversions below always succeed.
+        If Not IsNumeric(ounces) Or Not IsNumeric(weight) Or Not IsNumeric(percent) Or Not IsNumeric(hours) Then
+            ShowMsgBox("Enter the values")
             Exit Sub
         End If
 
@@ -94,7 +94,7 @@ Public Class BloodAlcoholForm
         ' The hint appears only when Calc is pressed from the input tab. The switch below then
         ' always lands on the output tab.
         If TabControl1.SelectedIndex = 0 Then
-            MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+            ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
 
         End If
 
@@ -244,20 +244,23 @@ Public Class BloodAlcoholForm
 
         bytCntrIndex1 = 1
         ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>
-    ''' Any change to this field, including one from the keypad, also makes it the keypad target.
+    ''' Typing in this field also makes it the keypad target. A change made while it lacks the
+    ''' focus, such as Clear's, leaves the target alone.
     ''' </summary>
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         Dim ValidKeys As String
         flgip = 2
-        bytCntrIndex1 = 2
+        If txtValues1.Focused Then bytCntrIndex1 = 2
         ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
@@ -269,7 +272,7 @@ Public Class BloodAlcoholForm
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         Dim ValidKeys As String
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues2.Focused Then bytCntrIndex1 = 3
         ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
@@ -283,17 +286,19 @@ Public Class BloodAlcoholForm
 
         bytCntrIndex1 = 3
         ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         Dim ValidKeys As String
         flgip = 4
-        bytCntrIndex1 = 4
+        If txtValues3.Focused Then bytCntrIndex1 = 4
         ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
@@ -307,11 +312,13 @@ Public Class BloodAlcoholForm
 
         bytCntrIndex1 = 4
         ValidKeys = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
@@ -320,13 +327,14 @@ Public Class BloodAlcoholForm
         txtValues2.Text = ""
         txtValues3.Text = ""
         txtValOP0.Text = ""
+        txtValOP1.Text = ""
     End Sub
 
     ''' <summary>
     ''' Leaving the form closes it, so entered values are not kept between visits.
     ''' </summary>
     Private Sub frmAuto4_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 
 End Class

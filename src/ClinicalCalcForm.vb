@@ -121,11 +121,13 @@ Public Class ClinicalCalcForm
         bytCntrIndex1 = 1
         Dim vch As String
         vch = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If (KeyAscii > 26) Then
             If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Dim flgip As Integer
@@ -133,7 +135,7 @@ Public Class ClinicalCalcForm
 
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 2
-        bytCntrIndex1 = 2
+        If txtValues2.Focused Then bytCntrIndex1 = 2
         Dim vch As String
         vch = "0123456789.-"
         If (KeyAscii > 26) Then
@@ -144,7 +146,7 @@ Public Class ClinicalCalcForm
     End Sub
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues3.Focused Then bytCntrIndex1 = 3
         Dim vch As String
         vch = "0123456789.-"
         If (KeyAscii > 26) Then
@@ -154,15 +156,17 @@ Public Class ClinicalCalcForm
         End If
     End Sub
 
-    Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
+    Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 3
         Dim vch As String
         vch = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If (KeyAscii > 26) Then
             If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
 
@@ -197,8 +201,8 @@ Public Class ClinicalCalcForm
     Dim Iput4 As Double
 
     Private Sub funcSolve1()
-        ' Iput1 is a form field, so with nothing selected it keeps the value from the last solve,
-        ' or 0 on the first one. The same holds in every funcSolve.
+        ' MenuItem1_Click solves only with an item selected, so one of these branches sets Iput1.
+        ' The same holds in every funcSolve.
         If Me.ComboBox1.SelectedItem = "90%" Then
             Iput1 = 1.645
 
@@ -209,7 +213,7 @@ Public Class ClinicalCalcForm
 
         End If
 
-        ' CDbl throws InvalidCastException on empty or non-numeric text.
+        ' MenuItem1_Click has checked that the text reads as a number.
         Iput2 = CDbl(txtValues1.Text)
 
         ' n = z^2 * 0.25 / (margin/100)^2, where 0.25 is p(1-p) at p = 0.5. At 95% and a margin of
@@ -296,10 +300,16 @@ Public Class ClinicalCalcForm
     ''' Any switch away from this form closes it, and the entered values are lost.
     ''' </summary>
     Private Sub ClinicalCalcForm_Deactivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+        ' No selection, or an input that is empty or does not read as a number, asks for the
+        ' values. txtValues3 is an input in every mode but 1005.
+        If ComboBox1.SelectedIndex < 0 Or Not IsNumeric(txtValues1.Text) Or (GlVal <> 1005 And Not IsNumeric(txtValues3.Text)) Then
+            ShowMsgBox("Enter the values")
+            Exit Sub
+        End If
         ' These GlVal codes must stay the same as those in ClinicalCalcForm_Load, so that each
         ' solve reads the list it was built for.
         If GlVal = 1005 Then

@@ -25,8 +25,8 @@ Public Class GfrCalculatorForm
         cboval1.Items.Add("Non-Black")
     End Sub
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        ' Nothing for a Double is 0, so an unselected sex or race combo leaves its factor at 0 and
-        ' the result at 0.
+        ' Nothing for a Double is 0, so an unselected sex or race combo leaves its factor at 0,
+        ' and the check below asks for the values.
         Dim Sex As Double = Nothing
         Dim Race As Double = Nothing
         Dim lval0Cr As Double
@@ -49,10 +49,10 @@ Public Class GfrCalculatorForm
         lval1Age = Val(txtValues1.Text)
         lval2BUN = Val(txtValues2.Text)
         lval3Alb = Val(txtValues3.Text)
-        ' Val returns 0 for blank or non-numeric text. Only the case where all four values are 0
-        ' is stopped here.
-        If lval0Cr = 0 And lval1Age = 0 And lval2BUN = 0 And lval3Alb = 0 Then
-            MsgBox("Enter the values")
+        ' Val returns 0 for blank or non-numeric text. Any value or factor of 0 is stopped here:
+        ' 0 raised to a negative power is Infinity, and any other 0 makes the estimate 0.
+        If lval0Cr = 0 Or lval1Age = 0 Or lval2BUN = 0 Or lval3Alb = 0 Or Sex = 0 Or Race = 0 Then
+            ShowMsgBox("Enter the values")
         Else
             ' MDRD estimate: 170 × Cr^-0.999 × Age^-0.176 × Sex × Race × BUN^-0.17 × Alb^0.318.
             ' With Cr, Age, BUN and Alb all 1, female and Black, this gives 170 × 0.762 × 1.18 ≈
@@ -61,7 +61,7 @@ Public Class GfrCalculatorForm
             ' The hint shows only when Calc is used from the Input tab. The view then always moves
             ' to the Output tab.
             If TabControl1.SelectedIndex = 0 Then
-                MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", MsgBoxStyle.OKOnly, "MediCalc - Example Labs")
+                ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", MsgBoxStyle.OKOnly, "MediCalc - Example Labs")
             End If
             TabControl1.SelectedIndex = 1
         End If
@@ -187,18 +187,21 @@ Public Class GfrCalculatorForm
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
         Dim ValKey = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(ValKey, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     ''' <summary>
-    ''' Typing or keypad entry in this field also points the keypad at it.
+    ''' Typing in this field also points the keypad at it. A change made while it lacks the
+    ''' focus, such as Clear's, leaves the target alone.
     ''' </summary>
     Private Sub txtValues1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
-        bytCntrIndex1 = 2
+        If txtValues1.Focused Then bytCntrIndex1 = 2
         Dim ValKey = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValKey, Chr(KeyAscii)) = 0 Then
@@ -208,7 +211,7 @@ Public Class GfrCalculatorForm
     End Sub
     Private Sub txtValues2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues2.Focused Then bytCntrIndex1 = 3
         Dim ValKey = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValKey, Chr(KeyAscii)) = 0 Then
@@ -219,15 +222,17 @@ Public Class GfrCalculatorForm
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
         Dim ValKey = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(ValKey, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     Private Sub txtValues3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
-        bytCntrIndex1 = 4
+        If txtValues3.Focused Then bytCntrIndex1 = 4
         Dim ValKey = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(ValKey, Chr(KeyAscii)) = 0 Then
@@ -238,11 +243,13 @@ Public Class GfrCalculatorForm
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 4
         Dim ValKey = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(ValKey, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     ''' <summary>
     ''' Clears the numeric inputs and the result. The sex and race selections are kept.
@@ -255,10 +262,10 @@ Public Class GfrCalculatorForm
         txtValOP0.Text = ""
     End Sub
     ''' <summary>
-    ''' The form closes as soon as it is deactivated, so entered values do not survive switching
-    ''' away.
+    ''' The form closes when another window takes the activation, so entered values do not survive
+    ''' switching away. Its own message box leaves it open.
     ''' </summary>
     Private Sub frmMed5_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

@@ -24,6 +24,11 @@ Module Module2
     Public bytCntrIndex As Byte
     Public I As Integer
     Public x As Integer
+    ''' <summary>
+    ''' True while ShowMsgBox's box is open. The box takes the activation from the screen that
+    ''' shows it, and that screen's Deactivate handler must then leave it open.
+    ''' </summary>
+    Public blnMsgBox As Boolean
 
     Sub Main()
         OpenDatabase(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MediCalc.db"))
@@ -42,6 +47,16 @@ Module Module2
         End If
         con1 = con
     End Sub
+
+    ''' <summary>
+    ''' MsgBox for the screens whose Deactivate handler closes them, with blnMsgBox set while it is
+    ''' open.
+    ''' </summary>
+    Public Function ShowMsgBox(ByVal Prompt As String, Optional ByVal Buttons As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As String = Nothing) As MsgBoxResult
+        blnMsgBox = True
+        ShowMsgBox = MsgBox(Prompt, Buttons, Title)
+        blnMsgBox = False
+    End Function
 
     ''' <summary>
     ''' Binds the combo box to the shown properties that own shown units, with none picked yet, so

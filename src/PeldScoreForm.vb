@@ -57,10 +57,10 @@ Public Class PeldScoreForm
         Dim strv0 As String = txtValues0.Text
         Dim strv1 As String = txtValues1.Text
         Dim strv2 As String = txtValues2.Text
-        ' Only empty fields and unselected combos are caught here. Text that CDbl cannot parse
-        ' raises an exception at the calculation below.
-        If strc = Nothing Or strI = Nothing Or strv0 = Nothing Or strv1 = Nothing Or strv2 = Nothing Then
-            MsgBox("Enter the values")
+        ' Unselected combos, and fields that are empty or do not read as a number, are caught
+        ' here, so CDbl below always succeeds.
+        If strc = Nothing Or strI = Nothing Or Not IsNumeric(strv0) Or Not IsNumeric(strv1) Or Not IsNumeric(strv2) Then
+            ShowMsgBox("Enter the values")
         Else
             ' Albumin, bilirubin and INR must all be above zero. Zero makes Math.Log return
             ' negative infinity and a negative value gives NaN, so neither is rejected here.
@@ -70,7 +70,7 @@ Public Class PeldScoreForm
             ' The hint appears only when the calculation starts from the input tab; the output
             ' tab is then shown.
             If TabControl1.SelectedIndex = 0 Then
-                MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+                ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
             End If
             TabControl1.SelectedIndex = 1
         End If
@@ -200,20 +200,22 @@ Public Class PeldScoreForm
         bytCntrIndex1 = 1
         '   To filter numbers, minus and decimal
         Dim strAVstring As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>
-    ''' TextChanged also fires when the keypad or Clear writes to this field, so those writes
-    ''' move the keypad target here too.
+    ''' TextChanged also fires when the keypad or Clear writes to this field. Only a change made
+    ''' while the field has the focus moves the keypad target here.
     ''' </summary>
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
-        bytCntrIndex1 = 2
+        If txtValues1.Focused Then bytCntrIndex1 = 2
         '   To filter numbers, minus and decimal
         Dim strAVstring As String = "0123456789.-"
         If KeyAscii > 26 Then
@@ -225,7 +227,7 @@ Public Class PeldScoreForm
 
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues2.Focused Then bytCntrIndex1 = 3
         '   To filter numbers, minus and decimal
         Dim strAVstring As String = "0123456789.-"
         If KeyAscii > 26 Then
@@ -239,11 +241,13 @@ Public Class PeldScoreForm
         bytCntrIndex1 = 3
         '   To filter numbers, minus and decimal
         Dim strAVstring As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
@@ -260,7 +264,7 @@ Public Class PeldScoreForm
     ''' focus.
     ''' </summary>
     Private Sub frmMed3_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class
 '--End of Form

@@ -26,23 +26,23 @@ Public Class frmAuto1
         strValue2 = txtValues1.Text
         Value3 = txtValues2.Text
 
-        ' Only empty fields are refused here. Text such as "." or "-" passes this check and makes
-        ' CDbl throw.
-        If strValue1 = "" Or strValue2 = "" Or Value3 = "" Then
-            MsgBox("Highway heading, Wind direction and Speed are required")
+        ' Empty fields, and text that does not read as a number, such as "." or "-", are refused
+        ' here, so CDbl below always succeeds.
+        If Not IsNumeric(strValue1) Or Not IsNumeric(strValue2) Or Not IsNumeric(Value3) Then
+            ShowMsgBox("Highway heading, Wind direction and Speed are required")
 
         Else
 
-            ' 0.0174 turns the degree difference into radians for Sin and Cos. For example,
+            ' PI / 180 turns the degree difference into radians for Sin and Cos. For example,
             ' heading 0, wind 90 and speed 20 give about 20 crosswind and 0 along the road.
             ' Math.Round rounds halves to even, so 2.5 shows as 2.
-            txtValOP1.Text = Math.Round(Abs((CDbl(Value3) * Sin(0.0174 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
-            txtValOP3.Text = Math.Round(Abs((CDbl(Value3) * Cos(0.0174 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
+            txtValOP1.Text = Math.Round(Abs((CDbl(Value3) * Sin(PI / 180 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
+            txtValOP3.Text = Math.Round(Abs((CDbl(Value3) * Cos(PI / 180 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
 
             SUMW = Abs(CDbl(strValue2) - CDbl(strValue1))
-            SIGN = CDbl(strValue2) - CDbl(strValue1)
-            ' The side comes from the raw sign of wind minus heading, with no folding at 360.
-            ' Heading 350 with wind 10 gives -340, so "left".
+            ' Wind minus heading, folded into -180 to 180, so that its sign gives the side.
+            ' Heading 350 with wind 10 gives 20, so "right".
+            SIGN = ((CDbl(strValue2) - CDbl(strValue1) + 540) Mod 360) - 180
             If CDbl(SIGN) < 0 Then
                 txtValOP0.Text = "left"
             ElseIf CDbl(SIGN) > 0 Then
@@ -54,9 +54,10 @@ Public Class frmAuto1
             ElseIf CDbl(SIGN) = 180 Then
                 txtValOP0.Text = "none"
             End If
-            ' Gain covers differences above 90 up to and including 270, meaning the wind comes
-            ' from behind. Heading 10 with wind 200 differs by 190 and counts as a gain.
-            If CDbl(SUMW) > 90 And CDbl(SUMW) <= 270 Then
+            ' Gain covers differences from 90 up to and including 270, meaning the wind comes
+            ' from behind or straight across. Heading 10 with wind 200 differs by 190 and counts
+            ' as a gain.
+            If CDbl(SUMW) >= 90 And CDbl(SUMW) <= 270 Then
                 txtValOP2.Text = "gain"
             ElseIf CDbl(SUMW) < 90 Then
                 txtValOP2.Text = "loss"
@@ -67,7 +68,7 @@ Public Class frmAuto1
             ' The hint appears only when Calc is pressed from the Input tab. The next line always
             ' switches to Output.
             If TabControl1.SelectedIndex = 0 Then
-                MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+                ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
             End If
 
             TabControl1.SelectedIndex = 1
@@ -223,17 +224,19 @@ Public Class frmAuto1
         bytCntrIndex1 = 1
         Dim Strint As String
         Strint = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(Strint, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub txtValues1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
-        ' Any text change, including a keypad append, makes this box the keypad target.
-        bytCntrIndex1 = 2
+        ' A text change made while this box has the focus makes it the keypad target.
+        If txtValues1.Focused Then bytCntrIndex1 = 2
         Dim Strint As String
         Strint = "0123456789.-"
         If KeyAscii > 26 Then
@@ -245,7 +248,7 @@ Public Class frmAuto1
 
     Private Sub txtValues2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues2.Focused Then bytCntrIndex1 = 3
         Dim Strint As String
         Strint = "0123456789.-"
         If KeyAscii > 26 Then
@@ -259,11 +262,13 @@ Public Class frmAuto1
         bytCntrIndex1 = 3
         Dim Strint As String
         Strint = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(Strint, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>
@@ -285,10 +290,11 @@ Public Class frmAuto1
     End Sub
 
     ''' <summary>
-    ''' The form closes whenever it loses activation, so entered values are not kept.
+    ''' The form closes when another window takes the activation, so entered values are not kept.
+    ''' Its own message box leaves it open.
     ''' </summary>
     Private Sub frmAuto1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
 
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

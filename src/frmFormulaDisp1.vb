@@ -42,7 +42,7 @@ Public Class frmFormulaDisp1
         Dim txtIn() As TextBox = Inputs()
         For k As Integer = 0 To 7
             If strInputs(k) <> "" And Not IsNumeric(txtIn(k).Text) Then
-                MsgBox("Enter the values")
+                ShowMsgBox("Enter the values")
                 Exit Sub
             End If
         Next
@@ -60,7 +60,7 @@ Public Class frmFormulaDisp1
                     txtOut(k).Text = CStr(CDbl(New DataTable().Compute(strExpr, "")))
                 Catch
                     ' An expression that Compute refuses or cannot finish, such as a zero divisor.
-                    MsgBox("Enter the values")
+                    ShowMsgBox("Enter the values")
                     Exit Sub
                 End Try
             End If
@@ -88,6 +88,6 @@ Public Class frmFormulaDisp1
     End Sub
 
     Private Sub frmFormulaDisp1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

@@ -43,7 +43,7 @@ Public Class frmInsulin
         ' Val reads only the leading number, so "12abc" gives 12 and non-numeric text gives 0. A
         ' zero here stops the divisions below.
         If iv1 = 0 Then
-            MsgBox("Enter the values")
+            ShowMsgBox("Enter the values")
             Exit Sub
         Else
             If iv0 = 1 Then
@@ -62,7 +62,7 @@ Public Class frmInsulin
             ' The hint shows only when Calc is pressed from the input tab, so repeated
             ' calculations on the output tab do not repeat it.
             If TabControl1.SelectedIndex = 0 Then
-                MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+                ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
             End If
             TabControl1.SelectedIndex = 1
 
@@ -82,10 +82,10 @@ Public Class frmInsulin
         Dim iv2 As Double = Val(txtValues1.Text)
         Dim iv3 As Double = Val(txtValues2.Text)
         Dim iv4 As Double = Val(txtValues3.Text)
-        ' Only an all-zero entry is rejected. With iv1 at 0, the Double divisors become infinity,
-        ' so each term works out to 0 and no exception is raised.
-        If iv1 = 0 And iv2 = 0 And iv3 = 0 And iv4 = 0 Then
-            MsgBox("Enter the values")
+        ' The total daily dose iv1 divides 1800, 1500, 500 and 450 below, so a zero or empty one
+        ' asks for the values.
+        If iv1 = 0 Then
+            ShowMsgBox("Enter the values")
             Exit Sub
         Else
             If iv0 = 1 Then
@@ -96,7 +96,7 @@ Public Class frmInsulin
                 txtValOP0.Text = CStr((iv2 - 1 * iv3) / (1500 / iv1) + iv4 / (450 / iv1))
             End If
             If TabControl1.SelectedIndex = 0 Then
-                MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+                ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
             End If
             TabControl1.SelectedIndex = 1
         End If
@@ -261,14 +261,16 @@ Public Class frmInsulin
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
         Dim aLetter As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
         ' Typing into this box also redirects later keypad input to it.
-        bytCntrIndex1 = 2
+        If txtValues1.Focused Then bytCntrIndex1 = 2
         Dim aLetter As String = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
@@ -277,7 +279,7 @@ Public Class frmInsulin
 
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues2.Focused Then bytCntrIndex1 = 3
         Dim aLetter As String = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
@@ -287,14 +289,16 @@ Public Class frmInsulin
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
         Dim aLetter As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
-        bytCntrIndex1 = 4
+        If txtValues3.Focused Then bytCntrIndex1 = 4
         Dim aLetter As String = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
@@ -304,13 +308,15 @@ Public Class frmInsulin
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 4
         Dim aLetter As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>
-    ''' Only txtValOP0 is cleared. txtValOP1 to txtValOP3 keep their last values.
+    ''' Clears the inputs and all four outputs.
     ''' </summary>
     Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         txtValues0.Text = ""
@@ -318,11 +324,14 @@ Public Class frmInsulin
         txtValues2.Text = ""
         txtValues3.Text = ""
         txtValOP0.Text = ""
+        txtValOP1.Text = ""
+        txtValOP2.Text = ""
+        txtValOP3.Text = ""
     End Sub
 
     Private Sub frmInsulin_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         ' Any switch away from this form closes it, so entered values are lost.
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 
     Private Sub lblValues4_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblValues4.ParentChanged

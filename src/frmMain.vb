@@ -51,8 +51,8 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Opens the form for the selected calculator. Any error, such as no item selected or a missing
-    ''' database row, is swallowed by the empty Catch, so the click then does nothing.
+    ''' Opens the form for the selected calculator. Any error, such as a missing database row, is
+    ''' swallowed by the empty Catch, so the click then does nothing.
     ''' </summary>
     Private Sub cmdLaunch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLaunch.Click
         ' Set before any form is shown, so that the Deactivate event does not end the application.
@@ -225,6 +225,7 @@ Public Class frmMain
                     rec1.Open("select * from tbMain where ID =  '" & Replace(value, "'", "''") & "'", con)
 
                     strUnitsCSV = CType(rec1.Fields(37).Value, String)
+                    rec1.Close()
 
 
                     Dim x As Integer
@@ -260,6 +261,7 @@ Public Class frmMain
 
 
                                 arrUnitName(z) = CType(rec2.Fields(1).Value, String)
+                                rec2.Close()
                                 z = z + 1
                                 x = x + 1
                                 Topindex1 = ""
@@ -535,6 +537,8 @@ Public Class frmMain
                         frmd01.txtValOP8.Visible = True
                     End If
 
+                    rec3.Close()
+
                     'Re-Initialize 
                     z = 0
                     ' Clears indexes 0 to 16, so both arrays must hold at least 17 entries.
@@ -565,7 +569,7 @@ Public Class frmMain
         k = Len(sFileName)
         If Err.Number Or k = 0 Then
             FileExists = False
-        Else
+        ElseIf Dir(sFileName) <> "" Then
             FileExists = True
         End If
     End Function
@@ -576,6 +580,11 @@ Public Class frmMain
     ''' </summary>
     Private Sub lstMain_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMain.SelectedIndexChanged
         Dim obj As String
+        ' A group with no calculators leaves the list empty, with no selected value.
+        If lstMain.SelectedValue Is Nothing Then
+            lblDisplay.Text = ""
+            Exit Sub
+        End If
         obj = lstMain.SelectedValue.ToString
 
         ' flap is only ever set to "0" in this form, so the tbConstMenu branch runs only if flap

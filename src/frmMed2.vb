@@ -74,7 +74,7 @@ Public Class frmMed2
         ' The output tab is always shown; the message appears only when starting from the input
         ' tab.
         If TabControl1.SelectedIndex = 0 Then
-            MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+            ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
             TabControl1.SelectedIndex = 1
         Else
             TabControl1.SelectedIndex = 1
@@ -89,10 +89,11 @@ Public Class frmMed2
     End Sub
 
     ''' <summary>
-    ''' The form closes whenever it loses activation, so selections are not kept.
+    ''' The form closes when another window takes the activation, so selections are not kept. Its
+    ''' own message box leaves it open.
     ''' </summary>
     Private Sub frmMed2_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 
     Private Sub txtValOP0_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValOP0.GotFocus

@@ -17,7 +17,7 @@ Public Class frmMxCalc
             txtResult.Text = CStr(CDbl(New DataTable().Compute(txtExpression.Text, "")))
         Catch
             ' An empty box, or an expression that Compute refuses.
-            MsgBox("Enter the values")
+            ShowMsgBox("Enter the values")
         End Try
     End Sub
 
@@ -27,6 +27,6 @@ Public Class frmMxCalc
     End Sub
 
     Private Sub frmMxCalc_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

@@ -34,14 +34,14 @@ Public Class frmNew
     ''' </summary>
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         If Len(Trim(txtUnitValue.Text)) = 0 Or Not IsNumeric(txtValue.Text) Or cbUnit.SelectedIndex < 0 Then
-            MsgBox("Enter the values")
+            ShowMsgBox("Enter the values")
             Exit Sub
         End If
         con.Execute("insert into tbUnits (UName, PropId, UValue, DF) values (?, ?, ?, '0')", Trim(txtUnitValue.Text), cbProperty.SelectedValue, dblUValues(cbUnit.SelectedIndex) * CDbl(txtValue.Text))
-        MsgBox("Unit Saved", MsgBoxStyle.OkOnly, "MediCalc - CYVELOR Tech")
+        ShowMsgBox("Unit Saved", MsgBoxStyle.OkOnly, "MediCalc - CYVELOR Tech")
     End Sub
 
     Private Sub frmNew_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

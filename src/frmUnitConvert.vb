@@ -34,7 +34,7 @@ Public Class frmUnitConvert
     ''' </summary>
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         If Not IsNumeric(txtInput.Text) Or lstUnitFrm.SelectedIndex < 0 Or lstUnitTo.SelectedIndex < 0 Then
-            MsgBox("Enter the values")
+            ShowMsgBox("Enter the values")
             Exit Sub
         End If
         txtOutput.Text = CStr(CDbl(txtInput.Text) * dblUValues(lstUnitFrm.SelectedIndex) / dblUValues(lstUnitTo.SelectedIndex))
@@ -46,6 +46,6 @@ Public Class frmUnitConvert
     End Sub
 
     Private Sub frmUnitConvert_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

@@ -20,10 +20,14 @@ Public Class frmkappa
 
     ''' <summary>
     ''' Reads the cells a, b, c and d from txtValues0..3, which lie in that order on the Input tab.
-    ''' Every field must hold a number, because CDbl raises on an empty field.
+    ''' A field that is empty or does not read as a number asks for the values before CDbl.
     ''' </summary>
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Dim x1, x2, x3, x4 As Double
+        If Not IsNumeric(txtValues0.Text) Or Not IsNumeric(txtValues1.Text) Or Not IsNumeric(txtValues2.Text) Or Not IsNumeric(txtValues3.Text) Then
+            ShowMsgBox("Enter the values")
+            Exit Sub
+        End If
         x1 = CDbl(txtValues0.Text)
         x2 = CDbl(txtValues1.Text)
         x3 = CDbl(txtValues2.Text)
@@ -31,7 +35,7 @@ Public Class frmkappa
         ' When all four are zero, N is 0 and every division below would be 0/0. This check stops
         ' before that.
         If x1 = 0 And x2 = 0 And x3 = 0 And x4 = 0 Then
-            MsgBox("Enter the values")
+            ShowMsgBox("Enter the values")
             Exit Sub
         End If
         txtValOP0.Text = x1 + x2 + x3 + x4
@@ -58,7 +62,7 @@ Public Class frmkappa
         ' The hint appears only when Calc is pressed from the Input tab. The switch to Output runs
         ' every time.
         If TabControl1.SelectedIndex = 0 Then _
-        MsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
+        ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")
         TabControl1.SelectedIndex = 1
     End Sub
     ''' <summary>
@@ -198,16 +202,18 @@ Public Class frmkappa
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
         Dim x As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(x, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
-        bytCntrIndex1 = 2
+        If txtValues1.Focused Then bytCntrIndex1 = 2
         Dim x As String = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(x, Chr(KeyAscii)) = 0 Then
@@ -218,7 +224,7 @@ Public Class frmkappa
 
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
-        bytCntrIndex1 = 3
+        If txtValues2.Focused Then bytCntrIndex1 = 3
         Dim x As String = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(x, Chr(KeyAscii)) = 0 Then
@@ -229,15 +235,17 @@ Public Class frmkappa
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
         Dim x As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(x, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
-        bytCntrIndex1 = 4
+        If txtValues3.Focused Then bytCntrIndex1 = 4
         Dim x As String = "0123456789.-"
         If KeyAscii > 26 Then
             If InStr(x, Chr(KeyAscii)) = 0 Then
@@ -248,16 +256,18 @@ Public Class frmkappa
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 4
         Dim x As String = "0123456789.-"
+        KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
             If InStr(x, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>
-    ''' Clearing txtValues1..3 fires their TextChanged handlers, which set bytCntrIndex1 to that
-    ''' field. The keypad target can therefore move after Clear.
+    ''' Clearing txtValues1..3 fires their TextChanged handlers. Only a field that has the focus
+    ''' sets bytCntrIndex1 there, so the keypad target stays on the focused field.
     ''' </summary>
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         txtValues0.Text = ""
@@ -270,9 +280,10 @@ Public Class frmkappa
         txtValOP3.Text = ""
     End Sub
     ''' <summary>
-    ''' The form closes as soon as it loses activation, so entries and results are not kept.
+    ''' The form closes when another window takes the activation, so entries and results are not
+    ''' kept. Its own message box leaves it open.
     ''' </summary>
     Private Sub frmkappa_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Me.Close()
+        If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

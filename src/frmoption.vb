@@ -232,7 +232,7 @@ Public Class frmoption
         bytflgIndex = 0
         cbProperty1.Visible = True
 
-        MsgBox("Select a Property from the list Below", , "MxCalc - Example Labs")
+        ShowMsgBox("Select a Property from the list Below", , "MxCalc - Example Labs")
         Dim da As AdoceDataAdapter
         Dim dsMain As DataSet
         da = New AdoceDataAdapter("Select * From tbProperty", con1)
@@ -264,13 +264,13 @@ Public Class frmoption
 
     End Function
     Public Sub NoData()
-        MsgBox("No Data For This Operation")
+        ShowMsgBox("No Data For This Operation")
     End Sub
     ''' <summary>
     ''' Showing the help form deactivates this one, so opening Help closes the options screen. Every
     ''' move is already saved, so nothing is lost.
     ''' </summary>
     Private Sub frmoption_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Close()
+        If Not blnMsgBox Then Close()
     End Sub
 End Class

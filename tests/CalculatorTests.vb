@@ -10,6 +10,16 @@ Public Class CalculatorTests
         Return ClickMenu(frm, "Calc")
     End Function
 
+    Private Shared Function Field(ByVal frm As Form, ByVal strName As String) As Object
+        Return frm.GetType().GetProperty(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+    End Function
+
+    Private Shared Sub Type(ByVal frm As Form, ByVal ParamArray strValues() As String)
+        For k As Integer = 0 To strValues.Length - 1
+            Field(frm, "txtValues" & k).Text = strValues(k)
+        Next
+    End Sub
+
     <Theory>
     <InlineData("Clinical Scores", "Survey Sample Size", "95%", "5", "", 384.16, "Survey Sample Size", "ConfLevel")>
     <InlineData("Blood and Kidney", "Schwartz Estimate - CRCL", "Infant (Term < 1 year)", "10", "70", 3.15, "Schwartz Estimate - CRCL", "proportionality constant")>
@@ -139,26 +149,95 @@ Public Class CalculatorTests
     <Fact>
     Sub CrosswindGivesSideSpeedAndGain()
         Dim frm = Launch(Of frmAuto1)("Travel", "Highway Crosswind")
-        frm.txtValues0.Text = "0"
-        frm.txtValues1.Text = "80"
-        frm.txtValues2.Text = "20"
-        Calc(frm)
-        Assert.Equal({"right", "20", "loss", "4"}, {frm.txtValOP0.Text, frm.txtValOP1.Text, frm.txtValOP2.Text, frm.txtValOP3.Text})
+        Dim Crosswind = Function(strHeading As String, strWind As String) As String()
+                            Type(frm, strHeading, strWind, "20")
+                            Calc(frm)
+                            Return {frm.txtValOP0.Text, frm.txtValOP1.Text, frm.txtValOP2.Text, frm.txtValOP3.Text}
+                        End Function
+        Assert.Equal({"right", "20", "loss", "3"}, Crosswind("0", "80"))
+        Assert.Equal({"right", "7", "loss", "19"}, Crosswind("350", "10"))
+        Assert.Equal({"right", "20", "gain", "0"}, Crosswind("0", "90"))
     End Sub
 
     <Fact>
-    Sub EmptyFieldsAskForTheValues()
+    Sub EmptyOrUnreadableFieldsAskForTheValues()
         Dim frmAlcohol = Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content")
         Assert.Equal({"Enter the values"}, Calc(frmAlcohol))
         Assert.Equal("", frmAlcohol.txtValOP0.Text)
+        Type(frmAlcohol, "1..2", "160", "5", "1")
+        Assert.Equal({"Enter the values"}, Calc(frmAlcohol))
         Dim frmGfr = Launch(Of GfrCalculatorForm)("Blood and Kidney", "GFR Estimation - MDRD Equation")
         Assert.Equal({"Enter the values"}, Calc(frmGfr))
+        frmGfr.cboval0.SelectedItem = "Female"
+        frmGfr.cboval1.SelectedItem = "Black"
+        Type(frmGfr, "1", "", "1", "1")
+        Assert.Equal({"Enter the values"}, Calc(frmGfr))
+        Assert.Equal("", frmGfr.txtValOP0.Text)
         Dim frmPeld = Launch(Of PeldScoreForm)("Clinical Scores", "PELD Score in Liver Disease")
+        Assert.Equal({"Enter the values"}, Calc(frmPeld))
+        frmPeld.cboval0.SelectedItem = "> 2 years old"
+        frmPeld.cboval1.SelectedItem = "Normal"
+        Type(frmPeld, "3.5", "1..2", "1")
         Assert.Equal({"Enter the values"}, Calc(frmPeld))
         Dim frmInsulin = Launch(Of frmInsulin)("Dosing and Body", "Initial insulin requirements")
         Assert.Equal({"Enter the values"}, Calc(frmInsulin))
+        frmInsulin = Launch(Of frmInsulin)("Dosing and Body", "Premeal Insulin Bolus")
+        frmInsulin.cboval0.SelectedItem = "Humalog"
+        Type(frmInsulin, "", "200", "100", "60")
+        Assert.Equal({"Enter the values"}, Calc(frmInsulin))
         Dim frmCrosswind = Launch(Of frmAuto1)("Travel", "Highway Crosswind")
         Assert.Equal({"Highway heading, Wind direction and Speed are required"}, Calc(frmCrosswind))
+        Type(frmCrosswind, ".", "10", "20")
+        Assert.Equal({"Highway heading, Wind direction and Speed are required"}, Calc(frmCrosswind))
+        Dim frmKappa = Launch(Of frmkappa)("Clinical Scores", "Kappa measurement")
+        Type(frmKappa, "20", "5", "", "15")
+        Assert.Equal({"Enter the values"}, Calc(frmKappa))
+        Dim frmClinical = Launch(Of ClinicalCalcForm)("Blood and Kidney", "Reticulocyte Production Index")
+        frmClinical.txtValues1.Text = "30"
+        frmClinical.txtValues3.Text = "90"
+        Assert.Equal({"Enter the values"}, Calc(frmClinical))
+        frmClinical.ComboBox1.SelectedItem = "Hct 30%-40%"
+        frmClinical.txtValues3.Text = ""
+        Assert.Equal({"Enter the values"}, Calc(frmClinical))
+        Assert.Equal("", frmClinical.txtValues2.Text)
+    End Sub
+
+    <Fact>
+    Sub TypedLettersAreRefused()
+        Dim Refuses = Function(txt As TextBox, chrKey As Char) As Boolean
+                          Dim args As New KeyPressEventArgs(chrKey)
+                          GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(txt, {args})
+                          Return args.Handled
+                      End Function
+        Dim frmClinical = Launch(Of ClinicalCalcForm)("Clinical Scores", "Survey Sample Size")
+        Assert.True(Refuses(frmClinical.txtValues1, "a"c))
+        Assert.False(Refuses(frmClinical.txtValues1, "7"c))
+        Assert.True(Refuses(Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content").txtValues0, "a"c))
+        Assert.True(Refuses(Launch(Of frmAuto1)("Travel", "Highway Crosswind").txtValues0, "a"c))
+        Assert.True(Refuses(Launch(Of frmkappa)("Clinical Scores", "Kappa measurement").txtValues0, "a"c))
+    End Sub
+
+    <Fact>
+    Sub ClearOrSolveLeavesTheKeypadOnTheFocusedField()
+        Dim KeypadAfterClear = Function(frm As Form) As String
+                              Field(frm, "txtValues1").Text = "160"
+                              Field(frm, "txtValues0").Focus()
+                              Application.DoEvents()
+                              ClickMenu(frm, "Clear")
+                              Field(frm, "cmdNumPad5").PerformClick()
+                              Return Field(frm, "txtValues0").Text
+                          End Function
+        Assert.Equal("5", KeypadAfterClear(Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content")))
+        Assert.Equal("5", KeypadAfterClear(Launch(Of PeldScoreForm)("Clinical Scores", "PELD Score in Liver Disease")))
+        Assert.Equal("5", KeypadAfterClear(Launch(Of frmInsulin)("Dosing and Body", "Premeal Insulin Bolus")))
+        Dim frmClinical = Launch(Of ClinicalCalcForm)("Clinical Scores", "Survey Sample Size")
+        frmClinical.ComboBox1.SelectedItem = "95%"
+        frmClinical.txtValues1.Focus()
+        Application.DoEvents()
+        frmClinical.cmdNumPad5.PerformClick()
+        Calc(frmClinical)
+        frmClinical.cmdNumPad5.PerformClick()
+        Assert.Equal("55", frmClinical.txtValues1.Text)
     End Sub
 
     <Fact>
