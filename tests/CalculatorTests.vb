@@ -220,13 +220,13 @@ Public Class CalculatorTests
     <Fact>
     Sub ClearOrSolveLeavesTheKeypadOnTheFocusedField()
         Dim KeypadAfterClear = Function(frm As Form) As String
-                              Field(frm, "txtValues1").Text = "160"
-                              Field(frm, "txtValues0").Focus()
-                              Application.DoEvents()
-                              ClickMenu(frm, "Clear")
-                              Field(frm, "cmdNumPad5").PerformClick()
-                              Return Field(frm, "txtValues0").Text
-                          End Function
+                                  Field(frm, "txtValues1").Text = "160"
+                                  Field(frm, "txtValues0").Focus()
+                                  Application.DoEvents()
+                                  ClickMenu(frm, "Clear")
+                                  Field(frm, "cmdNumPad5").PerformClick()
+                                  Return Field(frm, "txtValues0").Text
+                              End Function
         Assert.Equal("5", KeypadAfterClear(Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content")))
         Assert.Equal("5", KeypadAfterClear(Launch(Of PeldScoreForm)("Clinical Scores", "PELD Score in Liver Disease")))
         Assert.Equal("5", KeypadAfterClear(Launch(Of frmInsulin)("Dosing and Body", "Premeal Insulin Bolus")))
