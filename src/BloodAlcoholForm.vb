@@ -32,7 +32,7 @@ Public Class BloodAlcoholForm
     Dim piMenuTop As Double 'double
     Dim flgip As Int32
 
-    Private Sub frmMed4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BloodAlcoholForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.BringToFront()
     End Sub
 
@@ -333,7 +333,7 @@ Public Class BloodAlcoholForm
     ''' <summary>
     ''' Leaving the form closes it, so entered values are not kept between visits.
     ''' </summary>
-    Private Sub frmAuto4_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
+    Private Sub BloodAlcoholForm_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         If Not blnMsgBox Then Me.Close()
     End Sub
 

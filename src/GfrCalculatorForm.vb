@@ -18,7 +18,7 @@ Public Class GfrCalculatorForm
     ''' <summary>
     ''' These item strings are the ones MenuItem1_Click tests for.
     ''' </summary>
-    Private Sub frmMed5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GfrCalculatorForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cboval0.Items.Add("Male")
         cboval0.Items.Add("Female")
         cboval1.Items.Add("Black")
@@ -33,8 +33,8 @@ Public Class GfrCalculatorForm
         Dim lval1Age As Double
         Dim lval2BUN As Double
         Dim lval3Alb As Double
-        ' The text compared here must match the items added in frmMed5_Load, or the factor stays
-        ' 0.
+        ' The text compared here must match the items added in GfrCalculatorForm_Load, or the
+        ' factor stays 0.
         If cboval0.SelectedItem = "Male" Then
             Sex = 1
         ElseIf cboval0.SelectedItem = "Female" Then
@@ -265,7 +265,7 @@ Public Class GfrCalculatorForm
     ''' The form closes when another window takes the activation, so entered values do not survive
     ''' switching away. Its own message box leaves it open.
     ''' </summary>
-    Private Sub frmMed5_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
+    Private Sub GfrCalculatorForm_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         If Not blnMsgBox Then Me.Close()
     End Sub
 End Class

@@ -26,7 +26,7 @@ Public Class PeldScoreForm
 
     Dim flgip As Integer
 
-    Private Sub frmMed3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PeldScoreForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         cboval0.Items.Add("> 2 years old")
         cboval0.Items.Add("< 1 year old")
@@ -38,7 +38,7 @@ Public Class PeldScoreForm
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Dim strc As String
-        ' These must match the item text added in frmMed3_Load exactly, or the age term stays
+        ' These must match the item text added in PeldScoreForm_Load exactly, or the age term stays
         ' Nothing and the user is asked to enter values. Both the under-one and
         ' transplant-list choices add 0.436.
         If cboval0.SelectedItem = "> 2 years old" Then
@@ -263,7 +263,7 @@ Public Class PeldScoreForm
     ''' Leaving the form closes it, so entered values are not kept when another window takes
     ''' focus.
     ''' </summary>
-    Private Sub frmMed3_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
+    Private Sub PeldScoreForm_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         If Not blnMsgBox Then Me.Close()
     End Sub
 End Class
