@@ -107,10 +107,10 @@ Public Class ClinicalCalcForm
     Private Sub txtValues1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
@@ -119,11 +119,11 @@ Public Class ClinicalCalcForm
 
     Private Sub txtValues1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues1.KeyPress
         bytCntrIndex1 = 1
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
@@ -136,10 +136,10 @@ Public Class ClinicalCalcForm
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 2
         If txtValues2.Focused Then bytCntrIndex1 = 2
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
@@ -147,10 +147,10 @@ Public Class ClinicalCalcForm
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 3
         If txtValues3.Focused Then bytCntrIndex1 = 3
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
@@ -158,11 +158,11 @@ Public Class ClinicalCalcForm
 
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 3
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
@@ -173,20 +173,20 @@ Public Class ClinicalCalcForm
     Private Sub txtValues4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         flgip = 4
         bytCntrIndex1 = 4
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If
     End Sub
     Private Sub txtValues4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         bytCntrIndex1 = 4
-        Dim vch As String
-        vch = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If (KeyAscii > 26) Then
-            If ((InStr(vch, Chr(KeyAscii)) = 0)) Then
+            If ((InStr(ValidKeys, Chr(KeyAscii)) = 0)) Then
                 KeyAscii = 0
             End If
         End If

@@ -188,9 +188,9 @@ Public Class PeldScoreForm
         flgip = 1
         bytCntrIndex1 = 1
         '   To filter numbers, minus and decimal
-        Dim strAVstring As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -199,10 +199,10 @@ Public Class PeldScoreForm
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
         '   To filter numbers, minus and decimal
-        Dim strAVstring As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -217,9 +217,9 @@ Public Class PeldScoreForm
         flgip = 2
         If txtValues1.Focused Then bytCntrIndex1 = 2
         '   To filter numbers, minus and decimal
-        Dim strAVstring As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -229,9 +229,9 @@ Public Class PeldScoreForm
         flgip = 3
         If txtValues2.Focused Then bytCntrIndex1 = 3
         '   To filter numbers, minus and decimal
-        Dim strAVstring As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -240,10 +240,10 @@ Public Class PeldScoreForm
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
         '   To filter numbers, minus and decimal
-        Dim strAVstring As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(strAVstring, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If

@@ -211,10 +211,10 @@ Public Class frmAuto1
     Private Sub txtValues0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues0.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim Strint As String
-        Strint = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Strint, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -222,11 +222,11 @@ Public Class frmAuto1
 
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
-        Dim Strint As String
-        Strint = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(Strint, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -237,10 +237,10 @@ Public Class frmAuto1
         flgip = 2
         ' A text change made while this box has the focus makes it the keypad target.
         If txtValues1.Focused Then bytCntrIndex1 = 2
-        Dim Strint As String
-        Strint = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Strint, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -249,10 +249,10 @@ Public Class frmAuto1
     Private Sub txtValues2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
         If txtValues2.Focused Then bytCntrIndex1 = 3
-        Dim Strint As String
-        Strint = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Strint, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -260,11 +260,11 @@ Public Class frmAuto1
 
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
-        Dim Strint As String
-        Strint = "0123456789.-"
+        Dim ValidKeys As String
+        ValidKeys = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(Strint, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If

@@ -253,17 +253,17 @@ Public Class frmInsulin
     Private Sub txtValues0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
     End Sub
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
     End Sub
@@ -271,27 +271,27 @@ Public Class frmInsulin
         flgip = 2
         ' Typing into this box also redirects later keypad input to it.
         If txtValues1.Focused Then bytCntrIndex1 = 2
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
     End Sub
 
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
         If txtValues2.Focused Then bytCntrIndex1 = 3
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
     End Sub
 
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
     End Sub
@@ -299,18 +299,18 @@ Public Class frmInsulin
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
         If txtValues3.Focused Then bytCntrIndex1 = 4
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
     End Sub
 
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 4
-        Dim aLetter As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(aLetter, Chr(KeyAscii)) = 0 Then KeyAscii = 0
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
     End Sub

@@ -192,19 +192,19 @@ Public Class frmkappa
     Private Sub txtValues0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
     End Sub
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         bytCntrIndex1 = 1
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -214,9 +214,9 @@ Public Class frmkappa
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
         If txtValues1.Focused Then bytCntrIndex1 = 2
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -225,19 +225,19 @@ Public Class frmkappa
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
         If txtValues2.Focused Then bytCntrIndex1 = 3
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
     End Sub
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         bytCntrIndex1 = 3
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -246,19 +246,19 @@ Public Class frmkappa
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
         If txtValues3.Focused Then bytCntrIndex1 = 4
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
     End Sub
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 4
-        Dim x As String = "0123456789.-"
+        Dim ValidKeys As String = "0123456789.-"
         KeyAscii = Asc(e.KeyChar)
         If KeyAscii > 26 Then
-            If InStr(x, Chr(KeyAscii)) = 0 Then
+            If InStr(ValidKeys, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
