@@ -63,32 +63,29 @@ Public Class BloodAlcoholForm
         bacValue = ((CDbl(ounces) * CDbl(percent)) * 0.075 / CDbl(weight)) - (CDbl(hours) * 0.015)
 
 
-        Dim progval As String
-        progval = CStr(bacValue)
-
         ' A negative result means the hours outweigh the intake. The number is then replaced by
         ' text, so the output box never shows a negative BAC.
-        If (CDbl(progval) < 0) Then
+        If (CDbl(bacValue) < 0) Then
             analysis = "There is a negligible amount of alcohol in your system.  You are not legally intoxicated."
-            progval = "neglible amount"
+            bacValue = "neglible amount"
         Else
             ' A zero weight with zero ounces or zero percent gives 0 / 0, which is NaN.
-            If (progval = "NaN") Then
+            If (bacValue = "NaN") Then
                 analysis = "Please try again."
             End If
 
-            If (CDbl(progval) > 0.08) Then
+            If (CDbl(bacValue) > 0.08) Then
                 analysis = "In MOST ¾ and possibly ALL states you would be considered intoxicated and arrested for DUI."
             End If
             ' A value of exactly 0.08 matches neither test and leaves the analysis empty.
-            If (CDbl(progval) < 0.08) Then
+            If (CDbl(bacValue) < 0.08) Then
                 analysis = "You are not legally intoxicated"
             End If
 
         End If
 
 
-        txtValOP0.Text = progval
+        txtValOP0.Text = bacValue
         txtValOP1.Text = analysis
 
         ' The hint appears only when Calc is pressed from the input tab. The switch below then

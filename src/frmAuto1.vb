@@ -79,9 +79,7 @@ Public Class frmAuto1
     End Sub
 
     Private Sub txtValOP1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValOP1.GotFocus
-        Dim txtLength As Integer
-        txtLength = Len(txtValOP1.Text)
-        If txtLength > 0 Then
+        If Len(txtValOP1.Text) > 0 Then
 
             ' Echoes the label and value into the title box so the whole number can be read there.
             lblTitle.Text = lblValO1.Text & " = " & txtValOP1.Text
@@ -91,9 +89,7 @@ Public Class frmAuto1
     End Sub
 
     Private Sub txtValOP3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValOP3.GotFocus
-        Dim txtLength As Integer
-        txtLength = Len(txtValOP3.Text)
-        If txtLength > 0 Then
+        If Len(txtValOP3.Text) > 0 Then
 
             lblTitle.Text = lblValO2.Text & " = " & txtValOP3.Text
 
@@ -201,11 +197,9 @@ Public Class frmAuto1
     ''' Returns the text without its last character. For empty or all-blank text it returns Nothing.
     ''' </summary>
     Private Function MidValBS(ByVal strTxtVal As String) As String
-        Dim strMIDV As String
         If Len(Trim(strTxtVal)) > 0 Then
-            strMIDV = Mid(strTxtVal, 1, Len(strTxtVal) - 1)
+            MidValBS = Mid(strTxtVal, 1, Len(strTxtVal) - 1)
         End If
-        MidValBS = strMIDV
     End Function
 
     Private Sub txtValues0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues0.Click

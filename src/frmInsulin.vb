@@ -91,9 +91,9 @@ Public Class frmInsulin
             If iv0 = 1 Then
                 ' Example: iv1=50, iv2=200, iv3=100, iv4=60 gives (200-100)/36 + 60/10 = 2.78 + 6
                 ' = 8.78. This is the same as (iv2-iv3)*iv1/1800 + iv4*iv1/500.
-                txtValOP0.Text = CStr((iv2 - 1 * iv3) / (1800 / iv1) + iv4 / (500 / iv1))
+                txtValOP0.Text = CStr((iv2 - iv3) / (1800 / iv1) + iv4 / (500 / iv1))
             ElseIf iv0 = 2 Then
-                txtValOP0.Text = CStr((iv2 - 1 * iv3) / (1500 / iv1) + iv4 / (450 / iv1))
+                txtValOP0.Text = CStr((iv2 - iv3) / (1500 / iv1) + iv4 / (450 / iv1))
             End If
             If TabControl1.SelectedIndex = 0 Then
                 ShowMsgBox("To see the full value please tap on the Labels next to the Output Value with Colored Background", , "MediCalc - CYVELOR Tech")

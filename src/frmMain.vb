@@ -24,7 +24,7 @@ Public Class frmMain
         Dim ds As New DataSet("tbl_Category")
         da.Fill(ds, "tbl_Category")
         cbGroup.DisplayMember = "GrpName"
-        cbGroup.ValueMember = "GID".ToString
+        cbGroup.ValueMember = "GID"
         cbGroup.DataSource = ds.Tables("tbl_Category")
     End Sub
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class frmMain
         Dim ds As New DataSet("tbl_Category")
         da.Fill(ds, "tbl_Category")
         lstMain.DisplayMember = "Title"
-        lstMain.ValueMember = "ID".ToString
+        lstMain.ValueMember = "ID"
         lstMain.DataSource = ds.Tables("tbl_Category")
         cbGroup.Text = "Select a Group"
 
@@ -667,7 +667,6 @@ Public Class frmMain
 
     Private Sub MenuItem8_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         flap11 = "1"
-        strformName = "a"
         strformName = "a"
         Dim frmh As New frmHelp
         ' The title is set before Show, unlike the other forms opened here.

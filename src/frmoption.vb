@@ -52,13 +52,13 @@ Public Class frmoption
             da.Fill(ds, "tbl_Category")
             VisibleList.DataSource = ds.Tables("tbl_Category")
             VisibleList.DisplayMember = "UName"
-            VisibleList.ValueMember = "UID".ToString
+            VisibleList.ValueMember = "UID"
             da1 = New AdoceDataAdapter("select * from tbUnits  where PropID='" & Replace(NormalizeUnitId(strUID), "'", "''") & "' and DF='1'", con1)
             Dim ds1 As New DataSet("tbl_Category")
             da1.Fill(ds1, "tbl_Category")
             HiddenList.DataSource = ds1.Tables("tbl_Category")
             HiddenList.DisplayMember = "UName"
-            HiddenList.ValueMember = "UID".ToString
+            HiddenList.ValueMember = "UID"
 
         End If
 
@@ -210,7 +210,7 @@ Public Class frmoption
         da.Fill(dsMain, "tbl_Category")
         VisibleList.DataSource = dsMain.Tables("tbl_Category")
         VisibleList.DisplayMember = "TypeName"
-        VisibleList.ValueMember = "PropId".ToString
+        VisibleList.ValueMember = "PropId"
         Dim da1 As AdoceDataAdapter
         Dim dsMain1 As DataSet
         da1 = New AdoceDataAdapter("Select * From tbProperty where DF='1'", con1)
@@ -218,7 +218,7 @@ Public Class frmoption
         da1.Fill(dsMain1, "tbl_Category")
         HiddenList.DataSource = dsMain1.Tables("tbl_Category")
         HiddenList.DisplayMember = "TypeName"
-        HiddenList.ValueMember = "PropId".ToString
+        HiddenList.ValueMember = "PropId"
 
 
     End Sub
@@ -239,7 +239,7 @@ Public Class frmoption
         dsMain = New DataSet("tbl_Category")
         da.Fill(dsMain, "tbl_Category")
         cbProperty1.DisplayMember = "TypeName"
-        cbProperty1.ValueMember = "PropId".ToString
+        cbProperty1.ValueMember = "PropId"
         cbProperty1.DataSource = dsMain.Tables("tbl_Category")
     End Sub
     ''' <summary>
