@@ -37,36 +37,36 @@ Public Class PeldScoreForm
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        Dim strc As String
+        Dim strAgeTerm As String
         ' These must match the item text added in PeldScoreForm_Load exactly, or the age term stays
         ' Nothing and the user is asked to enter values. Both the under-one and
         ' transplant-list choices add 0.436.
         If cboval0.SelectedItem = "> 2 years old" Then
-            strc = 0
+            strAgeTerm = 0
         ElseIf cboval0.SelectedItem = "< 1 year old" Then
-            strc = 0.436
+            strAgeTerm = 0.436
         ElseIf cboval0.SelectedItem = "2 years old and on transplant list prior to first birthday" Then
-            strc = 0.436
+            strAgeTerm = 0.436
         End If
-        Dim strI As String
+        Dim strGrowthTerm As String
         If cboval1.SelectedItem = "Normal" Then
-            strI = 0
+            strGrowthTerm = 0
         ElseIf cboval1.SelectedItem = "Growth failure" Then
-            strI = 0.667
+            strGrowthTerm = 0.667
         End If
         Dim strv0 As String = txtValues0.Text
         Dim strv1 As String = txtValues1.Text
         Dim strv2 As String = txtValues2.Text
         ' Unselected combos, and fields that are empty or do not read as a number, are caught
         ' here, so CDbl below always succeeds.
-        If strc = Nothing Or strI = Nothing Or Not IsNumeric(strv0) Or Not IsNumeric(strv1) Or Not IsNumeric(strv2) Then
+        If strAgeTerm = Nothing Or strGrowthTerm = Nothing Or Not IsNumeric(strv0) Or Not IsNumeric(strv1) Or Not IsNumeric(strv2) Then
             ShowMsgBox("Enter the values")
         Else
             ' Albumin, bilirubin and INR must all be above zero. Zero makes Math.Log return
             ' negative infinity and a negative value gives NaN, so neither is rejected here.
             ' Example: albumin 3.5, bili 1, INR 1, age 0, growth 0 gives 10 * (-0.687 * ln
             ' 3.5), about -8.61.
-            txtValOP0.Text = 10 * (0.48 * Math.Log(CDbl(strv1)) + 1.857 * Math.Log(CDbl(strv2)) - 0.687 * Math.Log(CDbl(strv0)) + CDbl(strc) + CDbl(strI))
+            txtValOP0.Text = 10 * (0.48 * Math.Log(CDbl(strv1)) + 1.857 * Math.Log(CDbl(strv2)) - 0.687 * Math.Log(CDbl(strv0)) + CDbl(strAgeTerm) + CDbl(strGrowthTerm))
             ' The hint appears only when the calculation starts from the input tab; the output
             ' tab is then shown.
             If TabControl1.SelectedIndex = 0 Then

@@ -20,15 +20,15 @@ Public Class frmAuto1
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Dim SUMW As String, SIGN As String, strValue1 As String
-        Dim strValue2 As String, Value3 As String
+        Dim strValue2 As String, strValue3 As String
 
         strValue1 = txtValues0.Text
         strValue2 = txtValues1.Text
-        Value3 = txtValues2.Text
+        strValue3 = txtValues2.Text
 
         ' Empty fields, and text that does not read as a number, such as "." or "-", are refused
         ' here, so CDbl below always succeeds.
-        If Not IsNumeric(strValue1) Or Not IsNumeric(strValue2) Or Not IsNumeric(Value3) Then
+        If Not IsNumeric(strValue1) Or Not IsNumeric(strValue2) Or Not IsNumeric(strValue3) Then
             ShowMsgBox("Highway heading, Wind direction and Speed are required")
 
         Else
@@ -36,8 +36,8 @@ Public Class frmAuto1
             ' PI / 180 turns the degree difference into radians for Sin and Cos. For example,
             ' heading 0, wind 90 and speed 20 give about 20 crosswind and 0 along the road.
             ' Math.Round rounds halves to even, so 2.5 shows as 2.
-            txtValOP1.Text = Math.Round(Abs((CDbl(Value3) * Sin(PI / 180 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
-            txtValOP3.Text = Math.Round(Abs((CDbl(Value3) * Cos(PI / 180 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
+            txtValOP1.Text = Math.Round(Abs((CDbl(strValue3) * Sin(PI / 180 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
+            txtValOP3.Text = Math.Round(Abs((CDbl(strValue3) * Cos(PI / 180 * Abs(CDbl(strValue2) - CDbl(strValue1))))))
 
             SUMW = Abs(CDbl(strValue2) - CDbl(strValue1))
             ' Wind minus heading, folded into -180 to 180, so that its sign gives the side.

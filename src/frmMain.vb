@@ -219,7 +219,7 @@ Public Class frmMain
 
                     strUnitsCSV = ""
                     strformName = "a"
-                    Dim topIndex1 As String
+                    Dim strUnitID As String
 
                     rec1 = New InTheHand.AdoceNet.Recordset
                     rec1.Open("select * from tbMain where ID =  '" & Replace(value, "'", "''") & "'", con)
@@ -247,28 +247,28 @@ Public Class frmMain
                         If temp = "," Then
                             ' "9999" marks a slot with no unit. Its arrUnitName entry is not
                             ' written, which is why the arrays are cleared at the end.
-                            If Topindex1 = "9999" Then
+                            If strUnitID = "9999" Then
                                 z = z + 1
                                 x = x + 1
-                                Topindex1 = ""
+                                strUnitID = ""
 
                             Else
-                                arrUnitID(z) = CType(Topindex1, Long)
+                                arrUnitID(z) = CType(strUnitID, Long)
                                 rec2 = New InTheHand.AdoceNet.Recordset
                                 ' Fields(1) below is UName, because only UID and UName are
                                 ' selected.
-                                rec2.Open("Select UID,UName from tbUnits where UID = '" & Replace(Topindex1, "'", "''") & "' ", con)
+                                rec2.Open("Select UID,UName from tbUnits where UID = '" & Replace(strUnitID, "'", "''") & "' ", con)
 
 
                                 arrUnitName(z) = CType(rec2.Fields(1).Value, String)
                                 rec2.Close()
                                 z = z + 1
                                 x = x + 1
-                                Topindex1 = ""
+                                strUnitID = ""
                             End If
 
                         Else
-                            Topindex1 = Topindex1 + Mid(strUnitsCSV, x, 1)
+                            strUnitID = strUnitID + Mid(strUnitsCSV, x, 1)
                             x = x + 1
 
                         End If
