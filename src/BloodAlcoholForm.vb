@@ -20,16 +20,16 @@ Public Class BloodAlcoholForm
 
 #End Region
 
-    Dim Vwire As String 'string
+    Dim Vwire As String
     ''' <summary>
     ''' Input field the keypad writes to, 1 to 4 for txtValues0 to txtValues3. It stays 0 until a
     ''' field gets focus, and while it is 0 keypad presses change nothing.
     ''' </summary>
-    Dim bytCntrIndex1 As Byte 'byte
-    Dim Iput1 As Double 'double
-    Dim KeyAscii As Double 'double
-    Dim piMenuLeft As Double 'double
-    Dim piMenuTop As Double 'double
+    Dim bytCntrIndex1 As Byte
+    Dim Iput1 As Double
+    Dim KeyAscii As Double
+    Dim piMenuLeft As Double
+    Dim piMenuTop As Double
     Dim flgip As Int32
 
     Private Sub BloodAlcoholForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -42,7 +42,7 @@ Public Class BloodAlcoholForm
         Dim percent As String
         Dim hours As String
         Dim bacValue As String
-        Dim analysis As String 'string
+        Dim analysis As String
 
         ounces = txtValues0.Text
         weight = txtValues1.Text
@@ -180,7 +180,7 @@ Public Class BloodAlcoholForm
     ''' The "&lt;-" key removes the last character of the field chosen by bytCntrIndex1.
     ''' </summary>
     Private Sub cmdNumPadC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNumPadC.Click
-        Dim I As Integer 'int
+        Dim I As Integer
         For I = bytCntrIndex1 To bytCntrIndex1
             If I = 1 Then
                 txtValues0.Text = MidValBS(txtValues0.Text)
