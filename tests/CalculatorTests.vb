@@ -51,10 +51,7 @@ Public Class CalculatorTests
     <Fact>
     Sub BloodAlcoholGivesLevelAndAnalysis()
         Dim frm = Launch(Of BloodAlcoholForm)("Blood and Kidney", "Blood Alcohol Level Content")
-        frm.txtValues0.Text = "12"
-        frm.txtValues1.Text = "160"
-        frm.txtValues2.Text = "5"
-        frm.txtValues3.Text = "1"
+        Type(frm, "12", "160", "5", "1")
         Assert.Equal({strHint}, Calc(frm))
         Assert.Equal(0.013, CDbl(frm.txtValOP0.Text), 3)
         Assert.Equal("You are not legally intoxicated", frm.txtValOP1.Text)
@@ -78,9 +75,7 @@ Public Class CalculatorTests
         Dim frm = Launch(Of GfrCalculatorForm)("Blood and Kidney", "GFR Estimation - MDRD Equation")
         frm.cboval0.SelectedItem = "Female"
         frm.cboval1.SelectedItem = "Black"
-        For Each txt In {frm.txtValues0, frm.txtValues1, frm.txtValues2, frm.txtValues3}
-            txt.Text = "1"
-        Next
+        Type(frm, "1", "1", "1", "1")
         Calc(frm)
         Assert.Equal(152.86, CDbl(frm.txtValOP0.Text), 2)
     End Sub
@@ -90,9 +85,7 @@ Public Class CalculatorTests
         Dim frm = Launch(Of PeldScoreForm)("Clinical Scores", "PELD Score in Liver Disease")
         frm.cboval0.SelectedItem = "> 2 years old"
         frm.cboval1.SelectedItem = "Normal"
-        frm.txtValues0.Text = "3.5"
-        frm.txtValues1.Text = "1"
-        frm.txtValues2.Text = "1"
+        Type(frm, "3.5", "1", "1")
         Calc(frm)
         Assert.Equal(-8.61, CDbl(frm.txtValOP0.Text), 2)
     End Sub
@@ -100,10 +93,7 @@ Public Class CalculatorTests
     <Fact>
     Sub KappaGivesAgreementAndKappa()
         Dim frm = Launch(Of frmkappa)("Clinical Scores", "Kappa measurement")
-        frm.txtValues0.Text = "20"
-        frm.txtValues1.Text = "5"
-        frm.txtValues2.Text = "10"
-        frm.txtValues3.Text = "15"
+        Type(frm, "20", "5", "10", "15")
         Calc(frm)
         Assert.Equal("50", frm.txtValOP0.Text)
         Assert.Equal("0.7", frm.txtValOP1.Text)
@@ -138,10 +128,7 @@ Public Class CalculatorTests
         Assert.True(frm.txtValues3.Visible)
         Assert.False(frm.txtValOP1.Visible)
         frm.cboval0.SelectedItem = "Humalog"
-        frm.txtValues0.Text = "50"
-        frm.txtValues1.Text = "200"
-        frm.txtValues2.Text = "100"
-        frm.txtValues3.Text = "60"
+        Type(frm, "50", "200", "100", "60")
         Calc(frm)
         Assert.Equal(8.78, CDbl(frm.txtValOP0.Text), 2)
     End Sub
